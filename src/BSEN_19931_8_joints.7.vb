@@ -136,10 +136,10 @@ Partial Public Class BSEN_19931_8_joints
 
         listMsg = "Check chord shear failure resistance N0.v.Rd" : AddCalcDetails(listMsg)
         fValue(4) = mSectionFactor * fnc_K_ChordShear_N0Rd()
-        ' A value of -99 is taken as a failed chord shear result. The ratio is forced to 99 and
+        ' A negative value (the -99 marker, scaled by the section factor) is taken as a failed chord shear result. The ratio is forced to 99 and
         ' N0.Rd to zero, so the joint reports as failing without the ratio being divided by that
         ' value.
-        If fValue(4) = -99 Then
+        If fValue(4) < 0 Then
             mIR(0, 1) = 99
             mN_Rd(0) = 0
             fText(4) = "Chord shear failure "
@@ -436,7 +436,7 @@ Partial Public Class BSEN_19931_8_joints
 
         lN0_Rd = mArea(0) * mCfo * mFy(0)
         lM0_Rd = mSect(0).Wel_1 * mFy(0)
-        mIR(5, 1) = Math.Abs(mN_Ed(1) / lN0_Rd) ^ lQov
+        mIR(5, 1) = Math.Abs(mN_Ed(0) / lN0_Rd) ^ lQov
         mIR(5, 2) = Math.Abs(mMip_Ed(0)) / lM0_Rd
 
 

@@ -317,7 +317,7 @@ Partial Class BSEN_19931_8_joints
                 e.Graphics.DrawString("N0.Ed / N0.Rd =", prFont, Brushes.Black, Col2, y)
                 e.Graphics.DrawString(mIR(0, 1).ToString("0.00"), prFont, Brushes.Black, Col4, y)
             Case mIs_Kolap
-                Temp1 = 1 : IR1 = mIR(Temp1, 1) : IR2 = mIR(Temp1, 1)
+                Temp1 = 1 : IR1 = mIR(Temp1, 1) : IR2 = mIR(2, 1)
                 e.Graphics.DrawString("Braces", prFont, Brushes.Black, xOffset, y) : y += dy
                 e.Graphics.DrawString("N(i).Ed/N(i).Rd ", prFont, Brushes.Black, xOffset, y)
                 e.Graphics.DrawString("N(j).Ed/N(j).Rd ", prFont, Brushes.Black, Col4, y) : y += dy

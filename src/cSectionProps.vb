@@ -98,6 +98,10 @@ Public Class cSectionProps
 	Private Sub CHSproperties(ByVal D As Double, ByVal t As Double)
 		' Shear area of a circular section: D=100, t=5 gives 1000.
 		mAreaV = 2 * D * t
+		mArea = mPi / 4 * (D ^ 2 - (D - 2 * t) ^ 2)
+		mI_1 = mPi / 64 * (D ^ 4 - (D - 2 * t) ^ 4) : mI_2 = mI_1
+		mWel_1 = mI_1 / (D / 2) : mWel_2 = mWel_1
+		mWpl_1 = (D ^ 3 - (D - 2 * t) ^ 3) / 6 : mWpl_2 = mWpl_1
 	End Sub
 
 
