@@ -21,7 +21,11 @@ Module General1
     Public Sub KeyPress_TAB(ByVal e As KeyPressEventArgs)
         If e.KeyChar = Chr(13) Then
             e.Handled = True
-            Dim f As Form = Form.ActiveForm
+            ' The form holding the focus (Form.ActiveForm needs a window manager).
+            Dim f As Form = Nothing
+            For Each o As Form In Application.OpenForms
+                If o.ContainsFocus Then f = o
+            Next
             If f Is Nothing OrElse f.ActiveControl Is Nothing Then Exit Sub
             Dim c As Control = f.ActiveControl
             ' The innermost focused control, also inside containers such as split panels.
@@ -69,7 +73,7 @@ Module General1
         g.DrawLine(Pens.Black, x0, top + 2 * lineh, x1, top + 2 * lineh)
         g.DrawLine(Pens.Black, xm, top, xm, top + 3 * lineh)
 
-        g.DrawString(My.Application.Info.Title & "  " & My.Application.Info.Version.ToString, fontB, Brushes.Black, x0 + 4, top + 3)
+        g.DrawString(My.Application.Info.ProductName & "  " & My.Application.Info.Version.ToString, fontB, Brushes.Black, x0 + 4, top + 3)
         g.DrawString("Date: " & Format(Now, "dd MMM yyyy"), font, Brushes.Black, xm + 4, top + 4)
         g.DrawString("Registered user: " & user, font, Brushes.Black, x0 + 4, top + lineh + 4)
         g.DrawString("Page: 1", font, Brushes.Black, xm + 4, top + lineh + 4)
