@@ -243,7 +243,7 @@ Public Class cEurocode3_2005_Run
         ElseIf mS.Shape <> "I" And mS.Shape <> "[" And mS.Shape <> "[]" And mS.Shape <> "O" Then
             mErrors.Add("Section shape " & mS.Shape & " is not covered")
         End If
-        If mFy <= 0 Then mErrors.Add("Fy must be greater than zero")
+        If mFy <= 0 And mIsUserFy Then mErrors.Add("Fy must be greater than zero")
         If mGammaM0 <= 0 Or mGammaM1 <= 0 Then mErrors.Add(mchrGamma & "M0 and " & mchrGamma & "M1 must be greater than zero (NAD settings)")
         If mCmy <= 0 Or mCmz <= 0 Or mCmLT <= 0.25 Then mErrors.Add("Cmy and Cmz must be greater than 0, CmLT greater than 0.25")
         If mLb > 0 And (mC1LTB <= 0 Or mkLTB <= 0) Then mErrors.Add("C1 must be greater than zero")
@@ -268,6 +268,7 @@ Public Class cEurocode3_2005_Run
                 Case "BS" : mFy = y.FyByMaterialCode("BS5950_2000")
                 Case Else : mFy = y.FyByMaterialCode("EN10025")
             End Select
+            If mFy <= 0 Then mErrors.Add("No fy for grade " & mGrade & " at t = " & y.thickness & " mm")
         End If
         frmMain.lblGrade.Text = mGrade
         frmMain.lbl_Fy.Text = mFy.ToString("0.0")
@@ -950,10 +951,10 @@ Public Class cEurocode3_2005_Run
             If mErrors.Count = 0 Then
                 s &= .lbl_res_1.Text & " = " & .lbl_res_2.Text & vbNewLine
                 s &= .lbl_res_3.Text & " = " & .lblVy_IR.Text & vbNewLine
-                s &= .lbl_res_4.Text & ":  " & .lbl_res_5.Text & " = " & .lbl_res_9.Text & vbNewLine
-                s &= .lbl_res_10.Text & ":  " & .lbl_res_15.Text & vbNewLine
-                s &= "(6.62):  " & .lbl_res_20.Text & vbNewLine
-                If mHas641 Then s &= "6.2.9 (6.41):  " & .lbl_res_25.Text & vbNewLine
+                s &= .lbl_res_4.Text & ":  " & .lbl_res_6.Text & " + " & .lbl_res_7.Text & " + " & .lbl_res_8.Text & " = " & .lbl_res_9.Text & vbNewLine
+                s &= .lbl_res_10.Text & ":  " & .lbl_res_12.Text & " + " & .lbl_res_13.Text & " + " & .lbl_res_14.Text & " = " & .lbl_res_15.Text & vbNewLine
+                s &= "(6.62):  " & .lbl_res_17.Text & " + " & .lbl_res_18.Text & " + " & .lbl_res_19.Text & " = " & .lbl_res_20.Text & vbNewLine
+                If mHas641 Then s &= "6.2.9 (6.41):  " & .lbl_res_23.Text & " + " & .lbl_res_24.Text & " = " & .lbl_res_25.Text & vbNewLine
                 s &= vbNewLine
             End If
         End With
@@ -966,8 +967,10 @@ Public Class cEurocode3_2005_Run
         dlg.Title = "Save the calculation sheet"
         dlg.Filter = "Rich Text Format (*.rtf)|*.rtf"
         dlg.DefaultExt = "rtf"
-        If dlg.ShowDialog() <> DialogResult.OK Then Exit Sub
+        If dlg.ShowDialog() = DialogResult.OK Then WriteRtf(dlg.FileName)
+    End Sub
 
+    Private Sub WriteRtf(ByVal fname As String)
         Dim sb As New System.Text.StringBuilder
         sb.Append("{\rtf1\ansi\deff0{\fonttbl{\f0 Courier New;}}\f0\fs18 ")
         Dim text = "BS EN 1993-1-1:2005  (Eurocode 3)" & vbNewLine & "User: " & mRegisteredUser & "    Date: " & Format(Now, "dd MMM yyyy") & vbNewLine & vbNewLine &
@@ -981,7 +984,7 @@ Public Class cEurocode3_2005_Run
             End Select
         Next
         sb.Append("}")
-        File.WriteAllText(dlg.FileName, sb.ToString)
+        File.WriteAllText(fname, sb.ToString)
     End Sub
 #End Region
 
