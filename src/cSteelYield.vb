@@ -165,14 +165,14 @@ Public Class cSteelYield
     End Function
 
     ' AISC: Fy in ksi of the ASTM grade, t in inches. An EN grade takes the ASTM grade of the
-    ' nearest nominal yield: S 235 A36, S 275 A572 Gr 42, S 355 A572 Gr 50 / A992, S 450 A572
+    ' nearest nominal yield: S 235 A36, S 275 A572 Gr 42, S 355 A992, S 450 A572
     ' Gr 65.
     Private Function AiscFy(ByVal t As Double) As Double
         Select Case GradeKey()
             Case "A36", "S235" : Return If(t <= 8, 36, 32)
             Case "A572-42", "S275" : Return If(t <= 6, 42, 0)
-            Case "A572-50", "S355" : Return If(t <= 4, 50, 0)
-            Case "A992" : Return 50
+            Case "A572-50" : Return If(t <= 4, 50, 0)
+            Case "A992", "S355" : Return 50
             Case "A572-65", "S450" : Return If(t <= 1.25, 65, 0)
             Case Else : Return 0
         End Select
