@@ -303,8 +303,9 @@ Public Class cEurocode3_2005_Run
             .lbl_sec_data_6.Text = "Iy = " & Format(mS.Ixx, FormatStr)
             .lbl_sec_data_7.Text = "Iz = " & Format(mS.Iyy, FormatStr)
             If mS.Shape = "I" Or mS.Shape = "[" Then
-                .lbl_sec_data_8.Text = "It = " & Format(mS.Jtorsion, FormatStr)
-                .lbl_sec_data_9.Text = "Iw = " & Format(mS.Iwarping, FormatStr)
+                ' These two labels are narrower than the others: the values take the short form.
+                .lbl_sec_data_8.Text = "It=" & Format(mS.Jtorsion, "0.00E+00")
+                .lbl_sec_data_9.Text = "Iw=" & Format(mS.Iwarping, "0.00E+00")
             Else
                 .lbl_sec_data_8.Text = "ry = " & Format(mS.rxx, "####.## ")
                 .lbl_sec_data_9.Text = "rz = " & Format(mS.ryy, "####.## ")
