@@ -420,8 +420,6 @@ Partial Public Class frmAngleMain
             ' fails here before any control is changed.
             Dim IsUserSectionNo As Short = CShort(sr.ReadLine())
 
-            ' Any non-zero stored value means a user-defined section.
-            mIsUserSection = Not (Val(IsUserSectionNo) = 0)
             mSectionID = sr.ReadLine
 
             txtUserData_D.Text = sr.ReadLine()
@@ -433,6 +431,8 @@ Partial Public Class frmAngleMain
             ' before.
             cboSection.SelectedIndex = CInt(sr.ReadLine())
             lstSections.SelectedIndex = CInt(sr.ReadLine())
+            ' Any non-zero stored value means a user-defined section.
+            mIsUserSection = Not (Val(IsUserSectionNo) = 0)
 
             txtLcYY.Text = sr.ReadLine()
             txtLcZZ.Text = sr.ReadLine()
@@ -675,5 +675,175 @@ Partial Public Class frmAngleMain
         e.Graphics.DrawString(General1.Footer2, InputVariableFont, Brushes.Black, CInt(c1), X) : X = X + tempF
         e.Graphics.DrawString(General1.Footer3, InputVariableFont, Brushes.Black, CInt(c1), X)
 
+    End Sub
+
+    Private Sub PrintCodeCheck(ByRef y As Single, ByVal e As System.Drawing.Printing.PrintPageEventArgs)
+
+        'the interaction ratios of the code check
+        Dim c1 As Single = e.MarginBounds.X
+        Dim c6 As Single = c1 + 5 * CInt(e.MarginBounds.Width / 10)
+        Dim InputVariableFont As New Font("Courier New", 10, FontStyle.Regular)
+        Dim InputVariableFontB As New Font("Courier New", 10, FontStyle.Bold)
+        Dim tempF As Single = InputVariableFont.GetHeight(e.Graphics)
+
+        y = y + tempF
+        e.Graphics.DrawString("Code checks (interaction ratios)", InputVariableFontB, Brushes.Black, c1, y)
+        y = y + tempF
+        If mN_Ed < 0 Then
+            e.Graphics.DrawString("6.2.3   Tension        (6.5)  = " & mAcheck.IR_6_5.ToString("0.00"), InputVariableFont, Brushes.Black, c1, y)
+        Else
+            e.Graphics.DrawString("6.2.4   Compression    (6.9)  = " & mAcheck.IR_6_9.ToString("0.00"), InputVariableFont, Brushes.Black, c1, y)
+            e.Graphics.DrawString("6.3.1.1 Col buckle  (6.46) = " & mAcheck.IR_6_46.ToString("0.00"), InputVariableFont, Brushes.Black, c6, y)
+        End If
+        y = y + tempF
+        e.Graphics.DrawString("6.2.5   Bending u-u    (6.12) = " & mAcheck.IR_6_12_uu.ToString("0.00"), InputVariableFont, Brushes.Black, c1, y)
+        e.Graphics.DrawString("6.2.5   Bending v-v (6.12) = " & mAcheck.IR_6_12_vv.ToString("0.00"), InputVariableFont, Brushes.Black, c6, y)
+        y = y + tempF
+        e.Graphics.DrawString("6.2.6   Shear Y        (6.17) = " & mAcheck.IR_6_17_Y.ToString("0.00"), InputVariableFont, Brushes.Black, c1, y)
+        e.Graphics.DrawString("6.2.6   Shear Z     (6.17) = " & mAcheck.IR_6_17_Z.ToString("0.00"), InputVariableFont, Brushes.Black, c6, y)
+        y = y + tempF
+        e.Graphics.DrawString("6.3.2.1 LTB u-u        (6.54) = " & mAcheck.IR_6_54.ToString("0.00"), InputVariableFont, Brushes.Black, c1, y)
+        y = y + tempF
+        e.Graphics.DrawString("6.2.1 (7)  N.Ed/N.Rd + Mu.Ed/Mu.Rd + Mv.Ed/Mv.Rd = " & mIR_N_txt & " + " & mIR_Muu_txt & " + " & _
+                              mIR_Mvv_txt & " = " & mIRsum.ToString("0.00") & IIf(mIRsum <= 1, "  OK", "  FAILS"), InputVariableFont, Brushes.Black, c1, y)
+        y = y + tempF
+
+    End Sub
+
+    Private Sub lstSections_SelectedIndexChanged(sender As Object, e As EventArgs) Handles lstSections.SelectedIndexChanged
+        'a catalogue section is selected: user data is switched off
+        If lstSections.SelectedIndex < 0 Then Exit Sub
+        mIsUserSection = False
+        mlstSectionsSelectedIndex = lstSections.SelectedIndex
+        RecalculateAll()
+    End Sub
+
+    Private Sub cmdRunUserSection_Click(sender As System.Object, e As System.EventArgs) Handles cmdRunUserSection.Click
+        mIsUserSection = True
+        RecalculateAll()
+    End Sub
+
+    Private Sub chkUseBB_1_2_CheckedChanged(sender As System.Object, e As System.EventArgs) Handles chkUseBB_1_2.CheckedChanged
+        mIsAnnexBB = chkUseBB_1_2.Checked
+        lblLc_YY.Enabled = mIsAnnexBB
+        lblLc_ZZ.Enabled = mIsAnnexBB
+        txtLcYY.Enabled = mIsAnnexBB
+        txtLcZZ.Enabled = mIsAnnexBB
+        RecalculateAll()
+    End Sub
+
+    Private Sub optLegFixing_Click(sender As System.Object, e As System.EventArgs) Handles optLegFixingBolted.Click, optLegFixingWelded.Click
+        mJointIsBolted = optLegFixingBolted.Checked
+        mJointIsWelded = optLegFixingWelded.Checked
+        pnlBolted.Visible = mJointIsBolted
+        RecalculateAll()
+    End Sub
+
+    Private Sub txtInput_Enter(sender As Object, e As System.EventArgs) Handles txtPax.Enter, txtMyy.Enter, txtMzz.Enter, txtFvv_Y.Enter, txtFvv_Z.Enter, _
+        txtLcVV.Enter, txtLcYY.Enter, txtLcZZ.Enter, txtL_LTB.Enter, txtTorsion.Enter, txtFy.Enter
+        General1.Got_focus_txt(sender)
+    End Sub
+
+    Private Sub txtInput_Leave(sender As Object, e As System.EventArgs) Handles txtPax.Leave, txtMyy.Leave, txtMzz.Leave, txtFvv_Y.Leave, txtFvv_Z.Leave, _
+        txtLcVV.Leave, txtLcYY.Leave, txtLcZZ.Leave, txtL_LTB.Leave, txtTorsion.Leave, txtFy.Leave
+        General1.Lost_focus_txt(sender)
+    End Sub
+
+    Private Sub txtInput_KeyPress(sender As Object, e As System.Windows.Forms.KeyPressEventArgs) Handles txtPax.KeyPress, txtMyy.KeyPress, txtMzz.KeyPress, _
+        txtFvv_Y.KeyPress, txtFvv_Z.KeyPress, txtLcVV.KeyPress, txtLcYY.KeyPress, txtLcZZ.KeyPress, txtL_LTB.KeyPress, txtTorsion.KeyPress
+        General1.KeyPress_TAB(e)
+    End Sub
+
+    Private Sub txtInput_TextChanged(sender As System.Object, e As System.EventArgs) Handles txtPax.TextChanged, txtMyy.TextChanged, txtMzz.TextChanged, _
+        txtFvv_Y.TextChanged, txtFvv_Z.TextChanged, txtLcVV.TextChanged, txtLcYY.TextChanged, txtLcZZ.TextChanged, txtL_LTB.TextChanged, txtTorsion.TextChanged, _
+        txtJointBolts.TextChanged, txtJointPitch.TextChanged, txtJointE2.TextChanged, txtJointD0.TextChanged
+        'loads kN, kNm and lengths mm for PerformCodeCheck
+        mN_Ed = Val(txtPax.Text)
+        mMyy_Ed = Val(txtMyy.Text)
+        mMzz_Ed = Val(txtMzz.Text)
+        mFv_Y_Ed = Val(txtFvv_Y.Text)
+        mFv_Z_Ed = Val(txtFvv_Z.Text)
+        mLc_VV = Val(txtLcVV.Text)
+        mLc_YY = Val(txtLcYY.Text)
+        mLc_ZZ = Val(txtLcZZ.Text)
+        mJoint_Bolt_number = Val(txtJointBolts.Text)
+        mJoint_pitch = Val(txtJointPitch.Text)
+        mJoint_e2 = Val(txtJointE2.Text)
+        mJoint_d0 = Val(txtJointD0.Text)
+        RecalculateAll()
+    End Sub
+
+    Private Sub cmdViewCalcs_Click(sender As System.Object, e As System.EventArgs) Handles cmdViewCalcs.Click
+        Dim f As New frmCodeData
+        f.Width = 700
+        f.Show()
+        f.txtData.Text = mAcheck.CalculationDetails
+    End Sub
+
+    Private Sub cmdMomentsHelp_Click(sender As System.Object, e As System.EventArgs) Handles cmdMomentsHelp.Click, cmdHelpMoments.Click
+        Dim t As String
+        t = vbCrLf & "My.Ed and Mz.Ed are the moments about the geometric axes y-y and z-z of the angle." & vbCrLf
+        t = t & "A positive My.Ed and a positive Mz.Ed each put point 1 in tension." & vbCrLf
+        t = t & "They are resolved about the principal axes u-u and v-v (angle " & mchrAlpha & ") to Mu.Ed and Mv.Ed." & vbCrLf
+        t = t & "6.2.5: the elastic resistances use the smallest section modulus of the points 1, 2 and 3." & vbCrLf
+        t = t & "6.3.2: lateral torsional buckling about u-u over the length Lc v-v, Mcr from BS5950 Annex B.2." & vbCrLf
+        t = t & "6.2.1 (7): N.Ed/N.Rd + Mu.Ed/Mu.Rd + Mv.Ed/Mv.Rd <= 1." & vbCrLf
+        frmCodeData.Show()
+        frmCodeData.Text = "Help on moments"
+        frmCodeData.txtData.Text = t
+    End Sub
+
+    Private Sub cmdJointHelp_Click(sender As System.Object, e As System.EventArgs) Handles cmdJointHelp.Click
+        Dim t As String
+        t = vbCrLf & "Tension in an angle connected by one leg, BS EN 1993-1-8 3.10.3." & vbCrLf
+        t = t & "Bolts in one row along the member, pitch p1, edge distance e2, hole diameter d0." & vbCrLf
+        t = t & "1 bolt:   Nu.Rd = 2.0 (e2 - 0.5 d0) t fu / " & mchrGamma & "M2" & vbCrLf
+        t = t & "2 bolts:  Nu.Rd = " & mchrBeta & "2 A.net fu / " & mchrGamma & "M2" & vbCrLf
+        t = t & "3 or more bolts:  Nu.Rd = " & mchrBeta & "3 A.net fu / " & mchrGamma & "M2" & vbCrLf
+        t = t & mchrBeta & "2 and " & mchrBeta & "3 are interpolated on p1 between 2.5 d0 and 5 d0 (Table 3.8)." & vbCrLf
+        t = t & "Nt.Rd is the lesser of Nu.Rd and Npl.Rd. A welded leg uses Npl.Rd = A fy / " & mchrGamma & "M0." & vbCrLf
+        frmCodeData.Show()
+        frmCodeData.Text = "Help on bolted joints"
+        frmCodeData.txtData.Text = t
+    End Sub
+
+    Private Sub mnuFileOpen_Click(sender As System.Object, e As System.EventArgs) Handles mnuFileOpen.Click
+        With dlgOpen
+            .Title = "Open existing angle data file"
+            .Filter = "All files (*.*)|*.*"
+            If .ShowDialog() = Windows.Forms.DialogResult.OK Then
+                OpenFile(.FileName)
+            End If
+        End With
+    End Sub
+
+    Private Sub mnuFileSave_Click(sender As System.Object, e As System.EventArgs) Handles mnuFileSave.Click
+        With dlgSave
+            .Title = "Save angle data"
+            If .ShowDialog() = Windows.Forms.DialogResult.OK Then
+                FileSave(.FileName)
+                m_MruList.Add(.FileName)
+            End If
+        End With
+    End Sub
+
+    Private Sub mnuExit_Click(sender As System.Object, e As System.EventArgs) Handles mnuExit.Click
+        Me.Close()
+    End Sub
+
+    Private Sub mnuPrint_Click(sender As System.Object, e As System.EventArgs) Handles mnuPrint.Click, mnuPrintPreview.Click
+        If mIsCodeChecked = True Then
+            PrintOutput(sender Is mnuPrintPreview)
+        Else
+            MsgBox("Cannot print. Insufficient data. Have you any input errors?", MsgBoxStyle.Critical, "Printing error")
+        End If
+    End Sub
+
+    Private Sub mnuHelpProgram_Click(sender As System.Object, e As System.EventArgs) Handles mnuHelpProgram.Click
+        General1.ShowHelpFile(Me, My.Application.Info.DirectoryPath & "\bsen1993-2005.chm")
+    End Sub
+
+    Private Sub mnuHelpAbout_Click(sender As System.Object, e As System.EventArgs) Handles mnuHelpAbout.Click
+        General1.DisplayAboutForm(Me, mTitle, mAppVersion, mAppVersionDate, mAppAboutMessage, mRegisteredUser)
     End Sub
 End Class

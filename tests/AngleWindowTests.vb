@@ -1,0 +1,105 @@
+Imports System.Reflection
+
+Public Class AngleWindowTests
+
+    ' The window as the program opens it, with a catalogue angle chosen and the user's Fy typed.
+    Private Function OpenWindow() As frmAngleMain
+        Dim f As New frmAngleMain
+        f.Show()
+        f.lstSections.SelectedIndex = 0
+        f.txtFy.Text = "275"
+        Return f
+    End Function
+
+    Private Sub CallPrivate(ByVal f As frmAngleMain, ByVal name As String, ByVal path As String)
+        GetType(frmAngleMain).GetMethod(name, BindingFlags.NonPublic Or BindingFlags.Instance).Invoke(f, New Object() {path})
+    End Sub
+
+    <Fact>
+    Public Sub TypedLoadsAndLengthsReachTheCodeCheck()
+        Dim f = OpenWindow()
+        f.txtPax.Text = "60"
+        f.txtMyy.Text = "2"
+        f.txtMzz.Text = "-1"
+        f.txtFvv_Y.Text = "10"
+        f.txtLcVV.Text = "1500"
+
+        Dim c As New cBSEN_1993_AngleCheck
+        c.AngleSection = BaseCodeVB.SectionByID(f.lstSections.Items(0).ToString)
+        c.Fy = 275
+        c.N_Ed = 60
+        c.Myy_Ed = 2
+        c.Mzz_Ed = -1
+        c.Fv_Y_Ed = 10
+        c.lcVV = 1500
+        c.CodeCheck()
+        Assert.Equal(c.IRtermN.ToString("0.00"), f.lbl62_N.Text)
+        Assert.Equal(c.IRtermMu.ToString("0.00"), f.lbl62_Muu.Text)
+        Assert.Equal(c.IRtermMv.ToString("0.00"), f.lbl62_Mvv.Text)
+        Assert.Equal(c.IR_6_17_Y.ToString("0.00"), f.lblResults_FvY.Text)
+        Assert.True(c.IRtermN > 0.1 And c.IRtermMu > 0.1)
+        Assert.Equal(If(c.IRtermN + c.IRtermMu + c.IRtermMv <= 1, Color.LightGreen, Color.Red), f.lblPassFail_62.BackColor)
+
+        ' Annex BB.1.2 needs the y-y and z-z lengths
+        f.chkUseBB_1_2.Checked = True
+        Assert.True(f.txtLcYY.Enabled)
+        Assert.Equal("Column Lc.y or Lc.x <= 0", f.lblError.Text)
+        f.Close()
+    End Sub
+
+    <Fact>
+    Public Sub BoltedLegInTensionTakesTheBoltData()
+        Dim f = OpenWindow()
+        f.txtPax.Text = "-100"
+        Assert.True(f.fraTensionLoad.Visible)
+        Assert.Equal("Bolted joint data is missing", f.lblError.Text)
+
+        f.txtJointBolts.Text = "2"
+        f.txtJointPitch.Text = "75"
+        f.txtJointE2.Text = "40"
+        f.txtJointD0.Text = "20"
+        Dim s = BaseCodeVB.SectionByID(f.lstSections.Items(0).ToString)
+        ' EN 1993-1-8 3.10.3: beta2 = 0.55 at p1 = 3.75 d0, fu = 410 beside the user's Fy
+        Dim nuRd As Double = 0.55 * (s.Area - s.thickness * 20) * 410 / 1.25 / 1000
+        Assert.Equal((100 / Math.Min(nuRd, s.Area * 275 / 1000)).ToString("0.00"), f.lbl62_N.Text)
+
+        f.optLegFixingWelded.PerformClick()
+        Assert.False(f.pnlBolted.Visible)
+        Assert.Equal((100 / (s.Area * 275 / 1000)).ToString("0.00"), f.lbl62_N.Text)
+        f.Close()
+    End Sub
+
+    <Fact>
+    Public Sub FileSaveAndOpenRestoreSectionAndInputs()
+        Dim path As String = IO.Path.GetTempFileName()
+        For Each isUser As Boolean In {False, True}
+            Dim f = OpenWindow()
+            f.lstSections.SelectedIndex = 1
+            If isUser Then
+                f.TabControl1.SelectedIndex = 1
+                f.txtUserData_D.Text = "120"
+                f.txtUserData_B.Text = "80"
+                f.txtUserData_t.Text = "8"
+                f.cmdRunUserSection.PerformClick()
+            End If
+            f.txtPax.Text = "50"
+            f.txtMyy.Text = "1.5"
+            f.txtLcVV.Text = "1200"
+            CallPrivate(f, "FileSave", path)
+            Dim section As String = f.lblSection.Text
+            Dim sum As String = f.lbl62_sum.Text
+            f.Close()
+
+            Dim g = OpenWindow()
+            CallPrivate(g, "OpenFile", path)
+            Assert.Equal(section, g.lblSection.Text)
+            Assert.Equal(If(isUser, "120x80x8 RSA", g.lstSections.Items(1).ToString), g.lblSection.Text)
+            Assert.Equal("1.5", g.txtMyy.Text)
+            Assert.Equal("1200", g.txtLcVV.Text)
+            Assert.Equal(sum, g.lbl62_sum.Text)
+            g.Close()
+        Next
+        IO.File.Delete(path)
+    End Sub
+
+End Class
