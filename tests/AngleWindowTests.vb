@@ -44,7 +44,11 @@ Public Class AngleWindowTests
         f.chkUseBB_1_2.Checked = True
         Assert.True(f.txtLcYY.Enabled)
         Assert.Equal("Column Lc.y or Lc.x <= 0", f.lblError.Text)
-        f.Close()
+
+        f.cmdViewCalcs.PerformClick()
+        Assert.Contains("Summary of code checks", Application.OpenForms.OfType(Of frmCodeData).Last.txtData.Text)
+        f.mnuExit.PerformClick()
+        Assert.True(f.IsDisposed)
     End Sub
 
     <Fact>
@@ -62,6 +66,8 @@ Public Class AngleWindowTests
         ' EN 1993-1-8 3.10.3: beta2 = 0.55 at p1 = 3.75 d0, fu = 410 beside the user's Fy
         Dim nuRd As Double = 0.55 * (s.Area - s.thickness * 20) * 410 / 1.25 / 1000
         Assert.Equal((100 / Math.Min(nuRd, s.Area * 275 / 1000)).ToString("0.00"), f.lbl62_N.Text)
+        f.cmdJointHelp.PerformClick()
+        Assert.Contains("3.10.3", Application.OpenForms.OfType(Of frmCodeData).Last.txtData.Text)
 
         f.optLegFixingWelded.PerformClick()
         Assert.False(f.pnlBolted.Visible)
@@ -91,7 +97,7 @@ Public Class AngleWindowTests
             f.Close()
 
             Dim g = OpenWindow()
-            CallPrivate(g, "OpenFile", path)
+            CallPrivate(g, "FileRead", path)
             Assert.Equal(section, g.lblSection.Text)
             Assert.Equal(If(isUser, "120x80x8 RSA", g.lstSections.Items(1).ToString), g.lblSection.Text)
             Assert.Equal("1.5", g.txtMyy.Text)
