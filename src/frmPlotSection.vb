@@ -66,8 +66,10 @@ Public Class frmPlotSection
         Dim right As Single = CSng(x0 + B * sc + 8)
         g.DrawLine(Pens.Gray, x0 - 20, y0, x0 - 20, CSng(y0 + D * sc))
         g.DrawString("D = " & Format(D, "0.0"), f, Brushes.Black, 2, CSng(y0 + D * sc / 2))
-        g.DrawLine(Pens.Gray, x0, CSng(y0 + D * sc + 15), CSng(x0 + B * sc), CSng(y0 + D * sc + 15))
-        g.DrawString("B = " & Format(If(mS.Shape = "O", D, B1), "0.0"), f, Brushes.Black, CSng(x0 + B * sc / 2 - 30), CSng(y0 + D * sc + 20))
+        If mS.Shape <> "O" Then
+            g.DrawLine(Pens.Gray, x0, CSng(y0 + D * sc + 15), CSng(x0 + B * sc), CSng(y0 + D * sc + 15))
+            g.DrawString("B = " & Format(B1, "0.0"), f, Brushes.Black, CSng(x0 + B * sc / 2 - 30), CSng(y0 + D * sc + 20))
+        End If
         Select Case mS.Shape
             Case "I", "["
                 g.DrawString("tf = " & Format(T1, "0.0"), f, Brushes.Black, right, y0)

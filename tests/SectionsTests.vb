@@ -3,13 +3,19 @@ Imports BS_EN_1993_2005.MIRILIO_SectProps
 
 Public Class SectionsTests
 
-    ' The catalogue as the program finds it: British.csv beside the executable, which the
-    ' build copies beside the tests too.
+    ' The catalogue as the program finds it (under the test runner My.Application.Info.DirectoryPath
+    ' is the tests' folder, where the build copies British.csv too).
     Private Function British() As cSectionPropertiesData
         Dim d As New cSectionPropertiesData
-        d.Read_Input_File(Path.Combine(Path.GetDirectoryName(GetType(cSectionPropertiesData).Assembly.Location), "British.csv"), Nothing, False)
+        d.Read_Input_File(d.SectionsListBoxSelected("British", Nothing), Nothing, False)
         Return d
     End Function
+
+    ' Stands for the window that opens frmUserSection.
+    Public Class Caller
+        Public SectionObject As cSectionProperties
+        Public UserSectionCancelled As Boolean
+    End Class
 
     <Fact>
     Public Sub CatalogueIsFilteredByShapeAndReversed()
@@ -47,9 +53,18 @@ Public Class SectionsTests
 
     <Fact>
     Public Sub SingleSymmetricIPropertiesFromPlates()
-        ' Top flange 200x20, bottom flange 100x10, web 270x10, D = 300.
-        Dim s As New cSectionProperties
-        s.SetDimensionsByShape("I", 300, 200, 20, 100, 10, 10)
+        ' Top flange 200x20, bottom flange 100x10, web 270x10, D = 300, typed in the window.
+        Dim c As New Caller
+        Dim f As New frmUserSection
+        f.CallingObject = c
+        f.Show()
+        f.txtDescription.Text = "Plated"
+        f.txtD.Text = "300" : f.txtB1.Text = "200" : f.txtT1.Text = "20"
+        f.txtB2.Text = "100" : f.txtT2.Text = "10" : f.txtTw.Text = "10"
+        f.cmdOK.PerformClick()
+        Dim s = c.SectionObject
+        Assert.Equal("Plated", s.UserDescription)
+        Assert.Equal("mm", s.Units)
         Assert.True(s.IsSingleSymmetricI)
         Assert.Equal(7700, s.Area, 6)
         ' Centroid 100.844 mm below the top.
