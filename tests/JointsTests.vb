@@ -72,10 +72,10 @@ Public Class JointsTests
 
     <Fact>
     Public Sub ChsBraceMomentResistancesArePositive()
-        Using f = Joint(0, True, Chord & Brace1 & "17=5 18=2")
+        Using f = Joint(0, True, Chord & Brace1)
             ' Brace failure: fy (Wpl - (1 - beff/d) d (d - t) t), d 120, t 6, beff 100
             Assert.Equal("Mip.1.Rd  =  22.85   (Brace failure)", f.lblOut_6.Text)
-            Assert.Equal("0.55", f.lblRes_14.Text)
+            Assert.Equal("0.24", f.lblRes_14.Text)
         End Using
     End Sub
 
@@ -85,6 +85,26 @@ Public Class JointsTests
             Assert.Equal("99.00", f.lblRes_34.Text)
             Assert.Equal("X", f.lblPassFail_2.Text)
         End Using
+    End Sub
+
+    <Fact>
+    Public Sub SavedJointReopensFromTheRecentFilesMenu()
+        Dim path As String = IO.Path.Combine(IO.Path.GetTempPath(), "JointsTests.joint")
+        Dim results As String
+        Using f = Joint(3, True, Chord & Brace1 & Brace2 & "olap=70")
+            ' As File > Save does after its (modal) dialog: write the file, list it as recent.
+            f.GetType().GetMethod("SaveDataFile", Reflection.BindingFlags.NonPublic Or Reflection.BindingFlags.Instance).Invoke(f, New Object() {path})
+            results = f.lblOut_5.Text & f.lblOut_6.Text & f.lblRes_34.Text
+        End Using
+        Call New cMruList("BSEN1993_MRU", "frmJoint", New ToolStripMenuItem, 5).Add(path)
+        Using g As New BSEN_19931_8_joints
+            g.Show()
+            g.mnuFileM.DropDownItems.Cast(Of ToolStripItem).First(Function(x) CStr(x.Tag) = path).PerformClick()
+            Assert.True(g.optJoint_3.Checked And g.optBraceType_1.Checked)
+            Assert.Equal("70", g.txtIn_olap.Text)
+            Assert.Equal(results, g.lblOut_5.Text & g.lblOut_6.Text & g.lblRes_34.Text)
+        End Using
+        IO.File.Delete(path)
     End Sub
 
 End Class
