@@ -136,9 +136,9 @@ Partial Public Class BSEN_19931_8_joints
 
         listMsg = "Check chord shear failure resistance N0.v.Rd" : AddCalcDetails(listMsg)
         fValue(4) = mSectionFactor * fnc_K_ChordShear_N0Rd()
-        ' A negative value (the -99 marker, scaled by the section factor) is taken as a failed chord shear result. The ratio is forced to 99 and
-        ' N0.Rd to zero, so the joint reports as failing without the ratio being divided by that
-        ' value.
+        ' A negative value (the -99 marker, scaled by the section factor) is taken as a failed
+        ' chord shear result. The ratio is forced to 99 and N0.Rd to zero, so the joint reports
+        ' as failing without the ratio being divided by that value.
         If fValue(4) < 0 Then
             mIR(0, 1) = 99
             mN_Rd(0) = 0
