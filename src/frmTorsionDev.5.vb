@@ -4,8 +4,6 @@ Imports UserData_NET.cUserKey
 Partial Public Class frmTorsionDev
     Inherits System.Windows.Forms.Form
 
-    Private Property m_MruList As cMruList
-
     Private Sub FileRead(ByVal fname As String)
 
         Dim Line1 As String, Line2 As String, Ex_File As Boolean

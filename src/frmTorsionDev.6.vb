@@ -620,7 +620,7 @@ Partial Public Class frmTorsionDev
 
         cboSections.SelectedIndex = 0
 
-        SaveSetting("SpanAnalysis", "Sectionfile", "datafile", cboSectionFile.Text)
+        SaveSetting("BS1993Torsion", "Sectionfile", "datafile", cboSectionFile.Text)
 
     End Sub
 
