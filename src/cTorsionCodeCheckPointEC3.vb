@@ -557,7 +557,7 @@ Public Class cTorsionCodeCheckPointEC3
             Case "["
                 alphaLT = 0.76      'curve c
         End Select
-        ' betaLT feeds the curve below: fabricated sections take 1, rolled sections 0.75.
+        ' alphaLT0 (lambda.LT,0) and betaLT feed the curve below: fabricated 0.2 and 1, rolled 0.4 and 0.75.
         If mS.Fabricated = True Then
             alphaLT0 = 0.2
             betaLT = 1
@@ -575,7 +575,7 @@ Public Class cTorsionCodeCheckPointEC3
         xLT = Math.Min(xLT, 1)
 
         lambdaLT = Math.Sqrt(mS.Wply * mFy / mMcr)
-        phiLT = 0.5 * (1 + alphaLT * (lambdaLT - 0.4) + betaLT * Math.Pow(lambdaLT, 2))
+        phiLT = 0.5 * (1 + alphaLT * (lambdaLT - alphaLT0) + betaLT * Math.Pow(lambdaLT, 2))
         xLT2 = 1 / (phiLT + Math.Sqrt(phiLT ^ 2 - betaLT * lambdaLT ^ 2))
 
         xLT2 = Math.Min(xLT2, 1)

@@ -16,8 +16,21 @@ Public Class frmBeamAnalysisTorsion
     Private lblSpanBox As New Label With {.Left = 10, .Top = 38, .Width = 140}
 
     Private Const mPoints As Integer = 500
+    Private mUnits As String
 
     Public Property Units As String
+        Get
+            Return mUnits
+        End Get
+        Set(ByVal value As String)
+            mUnits = value
+            If mUnits = "US" Then
+                lblSpanBox.Text = "Span  ft" : lblUDL.Text = "UDL w  kip/ft"
+            Else
+                lblSpanBox.Text = "Span  m" : lblUDL.Text = "UDL w  kN/m"
+            End If
+        End Set
+    End Property
     Public Property Section As cSectionProperties
     Public Property YoungsModulus As Double
 
@@ -25,14 +38,6 @@ Public Class frmBeamAnalysisTorsion
         Me.Text = "2D beam analysis: simply supported span, uniformly distributed load"
         Me.ClientSize = New Size(330, 200)
         Me.Controls.AddRange(New Control() {lblSpan, lblSpanBox, txt_span, lblUDL, txtUDL, cmdAnalyse, lblResults})
-    End Sub
-
-    Private Sub frmBeamAnalysisTorsion_Activated(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Me.Activated
-        If Units = "US" Then
-            lblSpanBox.Text = "Span  ft" : lblUDL.Text = "UDL w  kip/ft"
-        Else
-            lblSpanBox.Text = "Span  m" : lblUDL.Text = "UDL w  kN/m"
-        End If
     End Sub
 
     Private Sub cmdAnalyse_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles cmdAnalyse.Click

@@ -29,6 +29,27 @@ Public Class TorsionTests
         Assert.Equal(0.5 * (1500 - 2000 * Math.Tanh(0.75)) / 1000, Twist(5, 0.5, 1500), 5)
     End Sub
 
+    <Fact>
+    Public Sub FabricatedSectionTakesLambdaLT0Of02()
+        ' 457x191x67 UB, fy 275, Lcr 6000, C1 1.13: Mcr = 194.40 kNm, lambda.LT = 1.442, alpha.LT 0.49;
+        ' fabricated (lambda.LT,0 = 0.2, beta 1): phi.LT = 1.844, chi.LT = 0.3341, Mb.Rd = 135.05 kNm
+        Dim d As New cSectionPropertiesData
+        d.Read_Input_File(d.SectionsListBoxSelected("British", Nothing), Nothing, False)
+        Dim s = d.SectionByID("457x191x67 UB")
+        s.Fabricated = True
+        Dim cp As New cTorsionCodeCheckPointEC3
+        cp.Section = s
+        cp.Fy = 275
+        cp.Lb_LTB = 6000
+        cp.C1_LTB = 1.13
+        cp.C2_LTB = 0.45
+        cp.Cmz = 0.9
+        cp.Myed = 100000000.0#
+        cp.CalculateCodeCheck()
+        Assert.Equal(194.4, cp.Mcr / 1000000.0#, 1)
+        Assert.Equal(135.05, cp.MbRd / 1000000.0#, 1)
+    End Sub
+
     Private Function TorsionWindow(ByVal loadCase As Integer) As frmTorsionDev
         Dim f = BS_EN_1993_2005.My.MyProject.Forms.frmTorsionDev
         f.Show()
