@@ -153,6 +153,10 @@ Partial Friend Class frmMain
                         txt_Fy.Text = CStr(mFy)
                     End If
                 Else
+                    ' A user section file starts with the same two index lines: the catalogue
+                    ' index does not apply to it, the grade does.
+                    sr.ReadLine()
+                    lstSteelGrade.SelectedIndex = CInt(sr.ReadLine())
                 End If
             End If
 

@@ -22,6 +22,14 @@ Partial Friend Class frmMain
         If Debug = False Then
             Call Main()
         End If
+        Call LoadAfterMain()
+    End Sub
+
+    ''' <summary>
+    ''' The rest of Load, once Main's licence check has passed. Tests and tries, which the check
+    ''' refuses, call it on a frmMain they create without showing it through Load.
+    ''' </summary>
+    Friend Sub LoadAfterMain()
         mTitle = "BS EN 1993-1-1:2005  (Eurocode 3)"
 
         Me.Text = mTitle
@@ -150,7 +158,7 @@ Partial Friend Class frmMain
         End If
         ' Each factor follows the same read-or-default pattern; only the key, the member and the
         ' default change.
-        dVal = Val(GetSetting("EC3_2005", "NAD", "GammaMj", ""))
+        dVal = Val(GetSetting("EC3_2005", "NAD", "GammaM5", ""))
         If dVal = 0 Then
             mGammaM5 = 1
             SaveSetting("EC3_2005", "NAD", "GammaM5", mGammaM5)

@@ -49,7 +49,6 @@ Partial Friend Class frmMain
 	'*******************************************************
 	'*******************************************************
 
-	Private IsInitialising As Boolean 'Are we in the process of initialising
 	''' <summary>
 	''' Separate from IsInitialising. The two flags are declared independently and can differ at any
 	''' moment.
