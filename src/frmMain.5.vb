@@ -26,8 +26,8 @@ Partial Friend Class frmMain
     End Sub
 
     ''' <summary>
-    ''' The rest of Load, once Main's licence check has passed. Tests and tries, which the check
-    ''' refuses, call it on a frmMain they create without showing it through Load.
+    ''' The rest of Load, after Main's licence check. Tests, which the check refuses, create frmMain
+    ''' without showing it and call this in place of Load.
     ''' </summary>
     Friend Sub LoadAfterMain()
         mTitle = "BS EN 1993-1-1:2005  (Eurocode 3)"

@@ -17,8 +17,10 @@ Public Class frmShear1993_1_5
     Public Property fyweb As Double
     Public Property fyflange As Double
 
-    Protected Overrides Sub OnActivated(ByVal e As System.EventArgs)
-        MyBase.OnActivated(e)
+    ' Used as a default instance that may be shown again with new values.
+    Protected Overrides Sub OnVisibleChanged(ByVal e As System.EventArgs)
+        MyBase.OnVisibleChanged(e)
+        If Not Me.Visible Then Exit Sub
         Me.Text = "Web check to EN 1993-1-5"
         ShowHandedValues(Me.Text, "Section", Section.ID, "GammaM0", GammaM0, "GammaM1", GammaM1,
                          "Neta", Neta, "Fed", Fed, "Ved", Ved, "Med", Med, "Ned", Ned,

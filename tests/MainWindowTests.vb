@@ -1,0 +1,106 @@
+Imports System.IO
+Imports System.Reflection
+
+Public Class MainWindowTests
+
+    ' frmMain as the program makes it (its default instance, which the code check writes into),
+    ' set going behind the licence check: the rest of Load without Load's call of Main.
+    Private Function Started() As frmMain
+        BS_EN_1993_2005.My.MyProject.Forms.frmMain = Nothing
+        Dim f As frmMain = BS_EN_1993_2005.My.MyProject.Forms.frmMain
+        f.LoadAfterMain()
+        Return f
+    End Function
+
+    ' File > Save goes through a dialog; the test saves straight to a path, as the dialog would.
+    Private Sub Save(ByVal f As frmMain, ByVal path As String)
+        GetType(frmMain).GetMethod("FileSave", BindingFlags.NonPublic Or BindingFlags.Instance).Invoke(f, {path})
+    End Sub
+
+    ' Opens the file again from the recent-files items of the File menu.
+    Private Sub OpenRecent(ByVal f As frmMain, ByVal path As String)
+        For Each item As ToolStripItem In f.mnuFileM.DropDownItems
+            If CStr(item.Tag) = path Then item.PerformClick() : Exit Sub
+        Next
+        Assert.True(False, "not in the recent files: " & path)
+    End Sub
+
+    <Fact>
+    Public Sub StartedBehindTheLicenceCheckShowsTheSectionChosen()
+        Dim f As frmMain = Started()
+        Assert.Equal("BS EN 1993-1-1:2005  (Eurocode 3)", f.Text)
+        Assert.True(f.lstSections.Items.Count > 1)
+        Assert.Equal(f.lstSections.Items(0).ToString, f.SectionObject.ID)
+        f.lstSections.SelectedIndex = 1
+        Assert.Equal(f.lstSections.Items(1).ToString, f.SectionObject.ID)
+        Assert.Contains(f.SectionObject.ID, f.lblsection.Text)
+        Assert.NotNull(f.CodeCheckObject)
+    End Sub
+
+    <Fact>
+    Public Sub CatalogueSectionFileSavedAndOpenedAgain()
+        Dim f As frmMain = Started()
+        Dim path As String = IO.Path.GetTempFileName()
+        f.lstSections.SelectedIndex = 1
+        f.txtInput_3.Text = "6000"
+        f.txtShearVy.Text = "12.5"
+        Save(f, path)
+        f.lstSections.SelectedIndex = 0
+        f.txtInput_3.Text = ""
+        f.txtShearVy.Text = ""
+        OpenRecent(f, path)
+        Assert.Equal(f.lstSections.Items(1).ToString, f.SectionObject.ID)
+        Assert.Equal("6000", f.txtInput_3.Text)
+        Assert.Equal("12.5", f.txtShearVy.Text)
+        File.Delete(path)
+    End Sub
+
+    ' A user section file starts with the catalogue and grade index lines, as a catalogue one does.
+    <Fact>
+    Public Sub UserSectionFileSavedAndOpenedAgain()
+        Dim f As frmMain = Started()
+        Dim path As String = IO.Path.GetTempFileName()
+        f.SectionObject = UserI(300)
+        f.lstSteelGrade.SelectedIndex = 1
+        f.txtInput_3.Text = "4000"
+        Save(f, path)
+        f.SectionObject = UserI(200)
+        f.lstSteelGrade.SelectedIndex = 0
+        f.txtInput_3.Text = ""
+        OpenRecent(f, path)
+        Assert.Equal(300, f.SectionObject.Depth)
+        Assert.Equal("My I 300", f.SectionObject.UserDescription)
+        Assert.Equal(1, f.lstSteelGrade.SelectedIndex)
+        Assert.Equal("4000", f.txtInput_3.Text)
+        File.Delete(path)
+    End Sub
+
+    Private Function UserI(ByVal d As Double) As cSectionProperties
+        Dim s As New cSectionProperties
+        s.Units = "mm"
+        s.UserDescription = "My I " & d
+        s.ID = s.UserDescription
+        s.SetDimensionsByShape("I", d, 150, 10, 150, 10, 7)
+        Return s
+    End Function
+
+    ' SecurityCheck's refusal is a message box: a timer reads and closes it, as a user would.
+    <Fact>
+    Public Sub SecurityCheckRefuses()
+        Dim said As String = ""
+        Dim t As New Timer With {.Interval = 200}
+        AddHandler t.Tick, Sub()
+                               For Each box As Form In Application.OpenForms.Cast(Of Form).ToList()
+                                   If box.Modal Then said &= box.Text : box.Close()
+                               Next
+                           End Sub
+        t.Start()
+        Dim ok As Boolean = True
+        SecurityCheck(ok)
+        t.Stop()
+        Assert.False(ok)
+        Assert.Equal("", RegisteredUser)
+        Assert.Equal("Licence", said)
+    End Sub
+
+End Class
