@@ -1,5 +1,6 @@
 Imports System.IO
 Imports System.Reflection
+Imports BS_EN_1993_2005.MIRILIO_SectProps
 
 Public Class MainWindowTests
 
