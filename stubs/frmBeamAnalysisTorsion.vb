@@ -60,7 +60,7 @@ Public Class frmBeamAnalysisTorsion
             dubResults(i, 3) = dubW * dubX * (dubL - dubX) / 2  'M = w x (L - x) / 2, sagging positive
         Next
         frmTorsionDev.AnalysisArray = dubResults
-        lblResults.Text = "Analysed at " & mPoints & " points." & vbNewLine & "M max = w.L²/8 = " & Format(dubW * dubL ^ 2 / 8, "0.000E+00") & vbNewLine & "V max = w.L/2 = " & Format(dubW * dubL / 2, "0.000E+00")
+        lblResults.Text = "Analysed at " & mPoints & " points (" & If(mUnits = "US", "kip, in", "N, mm") & ")." & vbNewLine & "M max = w.L²/8 = " & Format(dubW * dubL ^ 2 / 8, "0.000E+00") & vbNewLine & "V max = w.L/2 = " & Format(dubW * dubL / 2, "0.000E+00")
     End Sub
 
 End Class

@@ -37,14 +37,7 @@ Public Class TorsionTests
         d.Read_Input_File(d.SectionsListBoxSelected("British", Nothing), Nothing, False)
         Dim s = d.SectionByID("457x191x67 UB")
         s.Fabricated = True
-        Dim cp As New cTorsionCodeCheckPointEC3
-        cp.Section = s
-        cp.Fy = 275
-        cp.Lb_LTB = 6000
-        cp.C1_LTB = 1.13
-        cp.C2_LTB = 0.45
-        cp.Cmz = 0.9
-        cp.Myed = 100000000.0#
+        Dim cp As New cTorsionCodeCheckPointEC3 With {.Section = s, .Fy = 275, .Lb_LTB = 6000, .C1_LTB = 1.13, .C2_LTB = 0.45, .Cmz = 0.9, .Myed = 100000000.0#}
         cp.CalculateCodeCheck()
         Assert.Equal(194.4, cp.Mcr / 1000000.0#, 1)
         Assert.Equal(135.05, cp.MbRd / 1000000.0#, 1)
