@@ -212,7 +212,7 @@ Public Class cEurocode3_2005_Run
             AddInputDetails()
             GetClassification()
             If mClass = 4 Then
-                mErrors.Add("Class 4 section (flange " & mClassF & ", web " & mClassW & "): not covered by this check")
+                mErrors.Add("Class 4 (flange " & mClassF & ", web " & mClassW & "): not covered")
             Else
                 C_6_2_Resistances()
                 C_6_3_1_FlexuralBuckling()
@@ -244,8 +244,8 @@ Public Class cEurocode3_2005_Run
             mErrors.Add("Section shape " & mS.Shape & " is not covered")
         End If
         If mFy <= 0 And mIsUserFy Then mErrors.Add("Fy must be greater than zero")
-        If mGammaM0 <= 0 Or mGammaM1 <= 0 Then mErrors.Add(mchrGamma & "M0 and " & mchrGamma & "M1 must be greater than zero (NAD settings)")
-        If mCmy <= 0 Or mCmz <= 0 Or mCmLT <= 0.25 Then mErrors.Add("Cmy and Cmz must be greater than 0, CmLT greater than 0.25")
+        If mGammaM0 <= 0 Or mGammaM1 <= 0 Then mErrors.Add("NAD settings: " & mchrGamma & "M0, " & mchrGamma & "M1 must be > 0")
+        If mCmy <= 0 Or mCmz <= 0 Or mCmLT <= 0.25 Then mErrors.Add("Cmy, Cmz > 0 and CmLT > 0.25 needed")
         If mLb > 0 And (mC1LTB <= 0 Or mkLTB <= 0) Then mErrors.Add("C1 must be greater than zero")
         If mkcLTB <= 0 Or mkcLTB > 1 Then mErrors.Add("kc must lie between 0 and 1")
         Return mErrors.Count = 0
@@ -430,7 +430,7 @@ Public Class cEurocode3_2005_Run
                 mAvy = A - AwZ
                 AwY = mAvy : hwY = mS.Bflange
                 If hw / mS.tweb > 72 * mEpsilon / mNeta Then
-                    mWarnings.Add("hw/tw > 72" & mchrEpsilon & "/" & mchrNeta & ": check shear buckling to EN 1993-1-5 (web check)")
+                    mWarnings.Add("hw/tw > 72" & mchrEpsilon & "/" & mchrNeta & ": see Web check (1993-1-5)")
                 End If
             Case "[]"
                 mAvz = A * mS.Depth / (mS.Bflange + mS.Depth)
@@ -438,7 +438,7 @@ Public Class cEurocode3_2005_Run
                 hw = mS.Depth - 2 * mS.tweb : AwZ = 2 * hw * mS.tweb
                 hwY = mS.Bflange - 2 * mS.tweb : AwY = 2 * hwY * mS.tweb
                 If hw / mS.tweb > 72 * mEpsilon / mNeta Then
-                    mWarnings.Add("hw/t > 72" & mchrEpsilon & "/" & mchrNeta & ": check shear buckling to EN 1993-1-5")
+                    mWarnings.Add("hw/t > 72" & mchrEpsilon & "/" & mchrNeta & ": shear buckling, 1993-1-5")
                 End If
             Case "O"
                 mAvz = 2 * A / PI
@@ -470,7 +470,7 @@ Public Class cEurocode3_2005_Run
                 mNVRd = (A - rhoZ * AwZ - rhoY * AwY) * mFy / mGammaM0
         End Select
         If rhoZ > 0 Or rhoY > 0 Then
-            mWarnings.Add("V.Ed > 0.5 Vpl.Rd: resistances reduced for shear (6.2.8)")
+            mWarnings.Add("V.Ed > 0.5 Vpl.Rd: reduced for shear 6.2.8")
             AddCalcDetails("6.2.8 " & mchrRho & ".z = " & rhoZ.ToString("0.000") & "   " & mchrRho & ".y = " & rhoY.ToString("0.000") &
                            "   My.V.Rd = " & (mMyVRd / 1000000).ToString("0.0") & " kNm   Mz.V.Rd = " & (mMzVRd / 1000000).ToString("0.0") & " kNm   N.V.Rd = " & (mNVRd / 1000).ToString("0.0") & " kN")
         End If
@@ -593,7 +593,7 @@ Public Class cEurocode3_2005_Run
     Private Function FlexuralChi(ByVal Lcr As Double, ByVal I As Double, ByVal curve As String, ByVal axis As String, ByRef lambda As Double) As Double
         lambda = 0
         If Lcr <= 0 Then
-            If mNEd > 0 Then mWarnings.Add("Lcr." & axis & " not given: flexural buckling about " & axis & "-" & axis & " not checked")
+            If mNEd > 0 Then mWarnings.Add("Lcr." & axis & " not given: no buckling about " & axis & "-" & axis)
             Return 1
         End If
         Dim Ncr = PI ^ 2 * mEyoung * I / Lcr ^ 2
@@ -602,7 +602,7 @@ Public Class cEurocode3_2005_Run
         AddCalcDetails(axis & "-" & axis & ": Ncr = " & (Ncr / 1000).ToString("0.0") & " kN   " & mchrLambda & " = " & lambda.ToString("0.000") &
                        "   " & mchralpha & " = " & AlphaCurve(curve).ToString("0.00") & "   " & mchrChi & " = " & chi.ToString("0.000"))
         If mUse6312_4 And (lambda <= 0.2 Or mNEd / Ncr <= 0.04) Then
-            mWarnings.Add("6.3.1.2(4): buckling about " & axis & "-" & axis & " ignored (" & mchrLambda & " <= 0.2 or N.Ed/Ncr <= 0.04)")
+            mWarnings.Add("6.3.1.2(4): buckling " & axis & "-" & axis & " ignored")
             AddCalcDetails("     6.3.1.2(4): " & mchrLambda & " <= 0.2 or N.Ed/Ncr = " & (mNEd / Ncr).ToString("0.000") & " <= 0.04: " & mchrChi & " = 1")
             chi = 1
         End If
@@ -615,7 +615,7 @@ Public Class cEurocode3_2005_Run
         mChiT = 1 : mLambdaT = 0
         If Not (mS.Shape = "I" Or mS.Shape = "[") Then Exit Sub
         If mLcrT <= 0 Then
-            If mNEd > 0 Then mWarnings.Add("Lcr.T not given: torsional buckling not checked")
+            If mNEd > 0 Then mWarnings.Add("Lcr.T not given: no torsional buckling")
             Exit Sub
         End If
 
@@ -671,9 +671,9 @@ Public Class cEurocode3_2005_Run
         mChiLT = 1 : mfLTB = 1 : mChiLTmod = 1 : mMcr = 0 : mLambdaLT = 0
         mHasLTB = False
         If mS.Shape = "O" Then
-            mWarnings.Add("CHS: lateral torsional buckling not considered")
+            mWarnings.Add("CHS: no lateral torsional buckling")
         ElseIf mLb <= 0 Then
-            If mMyEd > 0 Then mWarnings.Add("Lcr.LTB not given: member taken as laterally restrained (" & mchrChi & ".LT = 1)")
+            If mMyEd > 0 Then mWarnings.Add("Lcr.LTB not given: no LTB (" & mchrChi & ".LT = 1)")
         Else
             mHasLTB = True
             mMcr = M_cr_LTB()
@@ -713,7 +713,7 @@ Public Class cEurocode3_2005_Run
                 AddCalcDetails("kc = " & mkcLTB.ToString("0.00") & "   f = " & mfLTB.ToString("0.000") & "   " & mchrChi & ".LT,mod = " & mChiLTmod.ToString("0.000"))
             End If
             If mUse6322_4 And (mLambdaLT <= lambda0 Or mMyEd / mMcr <= lambda0 ^ 2) Then
-                mWarnings.Add("6.3.2.2(4): lateral torsional buckling ignored")
+                mWarnings.Add("6.3.2.2(4): LTB ignored")
                 AddCalcDetails("6.3.2.2(4): " & mchrLambda & ".LT <= " & mchrLambda & ".LT,0 or My.Ed/Mcr = " & (mMyEd / mMcr).ToString("0.000") & " <= " & mchrLambda & ".LT,0^2: " & mchrChi & ".LT = 1")
                 mChiLT = 1 : mChiLTmod = 1
             End If

@@ -66,7 +66,7 @@ Public Class CodeRunTests
     Public Sub CHSHasNoLateralTorsionalBuckling()
         Dim f = Member("168.3x7.1 CHS", "S 355", 3000, 3000, 300, 20, 0)
         Assert.Contains("n.a.", f.lbl_add_data_5.Text)
-        Assert.Contains("CHS: lateral torsional buckling not considered", f.lstWarnings.Items.Cast(Of String))
+        Assert.Contains("CHS: no lateral torsional buckling", f.lstWarnings.Items.Cast(Of String))
         Assert.Equal(Value(f.lblSecRd_5), Value(f.lblSecRd_7))
     End Sub
 
@@ -77,7 +77,7 @@ Public Class CodeRunTests
         s.ID = "1000x200 girder"
         s.SetDimensionsByShape("I", 1000, 200, 10, 200, 10, 6)
         f.SectionObject = s
-        Assert.StartsWith("Class 4 section", CStr(f.lstErrors.Items(0)))
+        Assert.StartsWith("Class 4 (flange 3, web 4)", CStr(f.lstErrors.Items(0)))
         ' No result is shown for a section the check does not cover
         Assert.Equal("", f.lbl_res_9.Text)
     End Sub
