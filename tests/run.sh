@@ -7,7 +7,7 @@ dotnet build tests/Tests.vbproj -c Release -nologo -v q -clp:ErrorsOnly || exit 
 runner="${NUGET_PACKAGES:-$HOME/.nuget/packages}/xunit.runner.console/2.9.3/tools/net48/xunit.console.exe"
 export MONO_IOMAP=all
 out=$(mktemp)
-xvfb-run -a mono "$runner" tests/bin/Release/net48/Tests.dll -noshadow -parallel none 2>&1 | tee "$out"
+timeout 1800 xvfb-run -a mono "$runner" tests/bin/Release/net48/Tests.dll -noshadow -parallel none 2>&1 | tee "$out"
 rc=${PIPESTATUS[0]}
 line=$(grep -E "Total: [0-9]+, Errors: [0-9]+, Failed: [0-9]+" "$out" | tail -1)
 total=$(sed -E 's/.*Total: ([0-9]+).*/\1/' <<<"$line")
