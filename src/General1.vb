@@ -15,6 +15,10 @@ Module General1
     ' Back colour of the text box being edited.
     Private ReadOnly mEditColor As Color = Color.LightYellow
 
+    ' The page of the last header drawn: a page that follows one with more pages to come is the next.
+    Private mLastPage As PrintPageEventArgs
+    Private mPageNumber As Integer
+
     ''' <summary>
     ''' Enter in a text box moves on to the next control, as Tab does.
     ''' </summary>
@@ -76,7 +80,9 @@ Module General1
         g.DrawString(My.Application.Info.ProductName & "  " & My.Application.Info.Version.ToString, fontB, Brushes.Black, x0 + 4, top + 3)
         g.DrawString("Date: " & Format(Now, "dd MMM yyyy"), font, Brushes.Black, xm + 4, top + 4)
         g.DrawString("Registered user: " & user, font, Brushes.Black, x0 + 4, top + lineh + 4)
-        g.DrawString("Page: 1", font, Brushes.Black, xm + 4, top + lineh + 4)
+        If mLastPage IsNot Nothing AndAlso mLastPage.HasMorePages Then mPageNumber += 1 Else mPageNumber = 1
+        mLastPage = e
+        g.DrawString("Page: " & mPageNumber, font, Brushes.Black, xm + 4, top + lineh + 4)
         g.DrawString("Job:", font, Brushes.Black, x0 + 4, top + 2 * lineh + 4)
         g.DrawString("Calc by:            Checked by:", font, Brushes.Black, xm + 4, top + 2 * lineh + 4)
 

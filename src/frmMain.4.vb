@@ -116,6 +116,9 @@ Partial Friend Class frmMain
             ' section name, 14 inputs and then Fy. Only the block below rebuilds mS and calls
             ' PassInputData.
             If iReadversion2 Then
+                ' The file tells its kind: a user section file holds the shape where a catalogue
+                ' file holds Cmy.
+                mIsUserSection = Not IsNumeric(File.ReadAllLines(fname)(5))
                 'Input
                 If mIsUserSection = False Then
                     ' Setting this index raises cboSectionsFile.SelectedIndexChanged, which

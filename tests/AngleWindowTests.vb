@@ -108,4 +108,17 @@ Public Class AngleWindowTests
         IO.File.Delete(path)
     End Sub
 
+    ' The torsion windows read their catalogue through the same calls; the angle window keeps its own.
+    <Fact>
+    Public Sub KeepsItsCatalogueWhenTheTorsionWindowsReadAnother()
+        Dim f = OpenWindow()
+        Dim path As String = IO.Path.GetTempFileName()
+        IO.File.WriteAllText(path, "My I,I,300,150,7,10,0,,,,,,,,," & vbCrLf)
+        BS_EN_1993_2005.MIRILIO_SectProps.Read_Input_File(path, Nothing, False)
+        Assert.Equal(200, BaseCodeVB.SectionByID(f.lstSections.Items(2).ToString).Depth)
+        BS_EN_1993_2005.MIRILIO_SectProps.Read_Input_File(BS_EN_1993_2005.MIRILIO_SectProps.SectionsListBoxSelected("British", Nothing), Nothing, False)
+        IO.File.Delete(path)
+        f.Close()
+    End Sub
+
 End Class

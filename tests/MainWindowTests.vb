@@ -56,7 +56,8 @@ Public Class MainWindowTests
         File.Delete(path)
     End Sub
 
-    ' A user section file starts with the catalogue and grade index lines, as a catalogue one does.
+    ' A user section file starts with the catalogue and grade index lines, as a catalogue one does;
+    ' it opens with a catalogue section on show.
     <Fact>
     Public Sub UserSectionFileSavedAndOpenedAgain()
         Dim f As frmMain = Started()
@@ -65,7 +66,7 @@ Public Class MainWindowTests
         f.lstSteelGrade.SelectedIndex = 1
         f.txtInput_3.Text = "4000"
         Save(f, path)
-        f.SectionObject = UserI(200)
+        f.lstSections.SelectedIndex = 1
         f.lstSteelGrade.SelectedIndex = 0
         f.txtInput_3.Text = ""
         OpenRecent(f, path)
