@@ -119,6 +119,10 @@ Partial Friend Class frmMain
                 ' The file tells its kind: a user section file holds the shape where a catalogue
                 ' file holds Cmy.
                 mIsUserSection = Not IsNumeric(File.ReadAllLines(fname)(5))
+                ' Cleared so that the file's grade index below raises SelectedIndexChanged even
+                ' when highlighted already: its grade, not a typed Fy, decides unless the file
+                ' holds its own Fy ("***").
+                lstSteelGrade.SelectedIndex = -1
                 'Input
                 If mIsUserSection = False Then
                     ' Setting this index raises cboSectionsFile.SelectedIndexChanged, which
@@ -128,9 +132,10 @@ Partial Friend Class frmMain
                     lstSteelGrade.SelectedIndex = CInt(sr.ReadLine())
                     'Update combo lists and load data
                     Dim [iS] As String = sr.ReadLine().Trim()
-                    lstSections.SelectedItem = [iS]
-                    ' IndexOf gives -1 when the saved name is not in the reloaded list, and that
-                    ' leaves no section selected.
+                    ' Cleared first: setting the index the list already has raises no
+                    ' SelectedIndexChanged, and mS may be a user section. IndexOf gives -1 when
+                    ' the saved name is not in the reloaded list, and that leaves none selected.
+                    lstSections.SelectedIndex = -1
                     Dim index As Integer = lstSections.Items.IndexOf([iS])
                     lstSections.SelectedIndex = index
 

@@ -35,8 +35,6 @@ Partial Friend Class frmMain
         Me.Text = mTitle
         ' modifyed for code samples program
         RecordUse("BS_EN_1993-1_2005", mRegisteredUser)
-		' This runs before the defaults block below, so any member it sets that is also assigned
-		' there ends up with the later value.
 		Call GetNADsettings()
 
         mAppName = My.Application.Info.ProductName
@@ -65,7 +63,6 @@ Partial Friend Class frmMain
         mC2LTB = 0.45
         mkcLTB = 1
         mkLTB = 1
-        mNeta = 1
         mRolled = True
         mWelded = False
 
@@ -91,14 +88,15 @@ Partial Friend Class frmMain
         mLb = 0
         mLcolMajor = 0
         mLcolMinor = 0
-        ' S 275 is the starting grade until the user picks one from lstSteelGrade or types a yield
-        ' strength.
+        ' S 275 is the starting grade, selected in lstSteelGrade, until the user picks another one
+        ' or types a yield strength.
         mGrade = "S 275"
         mLoadUnits = "UK"
         mSteelThicknesscode = "EN"
 
         Dim ys As New cSteelYield
         ys.LoadListBoxEN10025(lstSteelGrade)
+        lstSteelGrade.SelectedItem = mGrade
 
         ' NOW Set up section file list and load last used
         Dim LastUsedDataFileName As String

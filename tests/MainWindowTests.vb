@@ -38,19 +38,36 @@ Public Class MainWindowTests
         Assert.NotNull(f.CodeCheckObject)
     End Sub
 
+    ' The NAD settings hold eta = 1.2 from the start. 457x191x67 UB S 275 (tf = 12.7 mm, fy = 275):
+    ' Av.z = max(A - 2 b tf + (tw + 2 r) tf = 4094, eta hw tw = 1.2 x 428.0 x 8.5 = 4366) mm2,
+    ' Vpl.z.Rd = 4366 x 275 / sqrt(3) / 1.0 = 693.1 kN.
+    <Fact>
+    Public Sub StartsWithTheNADSettingsEta()
+        SaveSetting("EC3_2005", "NAD", "Neta", "1.2")
+        Dim f As frmMain = Started()
+        f.lstSections.SelectedItem = "457x191x67 UB"
+        Assert.Equal("Vpl.z.Rd  = 693.1 kN", f.lblSecRd_8.Text)
+    End Sub
+
+    ' Saved before a grade is clicked, opened over a user section and a typed Fy while the file's
+    ' section and grade are still the ones highlighted: the file's section and grade are checked.
     <Fact>
     Public Sub CatalogueSectionFileSavedAndOpenedAgain()
         Dim f As frmMain = Started()
         Dim path As String = IO.Path.GetTempFileName()
+        Assert.Equal("S 275", f.lstSteelGrade.Text)
         f.lstSections.SelectedIndex = 1
         f.txtInput_3.Text = "6000"
         f.txtShearVy.Text = "12.5"
         Save(f, path)
-        f.lstSections.SelectedIndex = 0
+        f.SectionObject = UserI(300)
+        f.txt_Fy.Text = "420"
         f.txtInput_3.Text = ""
         f.txtShearVy.Text = ""
         OpenRecent(f, path)
         Assert.Equal(f.lstSections.Items(1).ToString, f.SectionObject.ID)
+        ' 254x146x31 UB, tf = 8.6 mm <= 16 mm: S 275 gives fy = 275 (EN 10025-2)
+        Assert.Equal("275.0", f.lbl_Fy.Text)
         Assert.Equal("6000", f.txtInput_3.Text)
         Assert.Equal("12.5", f.txtShearVy.Text)
         File.Delete(path)
