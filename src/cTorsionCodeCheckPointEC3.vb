@@ -426,8 +426,8 @@ Public Class cTorsionCodeCheckPointEC3
 
         ' Only the major-axis ratio is squared. Example: My.Ed/My.Rd = 0.8 contributes 0.64.
         IR_PI_y = (Myed / mMyRd) ^ 2  'P385  3.1.2
-        IR_PI_w = mMwed / mMwRd
-        IR_PI_z = mMzed / mMzRd
+        IR_PI_w = Math.Abs(mMwed) / mMwRd
+        IR_PI_z = Math.Abs(mMzed) / mMzRd
         IR_PI = IR_PI_y + IR_PI_w + IR_PI_z
 
         Dim s = "P385 plastic interaction (3.1.2)"
@@ -611,17 +611,17 @@ Public Class cTorsionCodeCheckPointEC3
 
     Private Sub Apply_1993_6_AppxA()
         'Interaction 1993-1-1 6.3.2.3 (6.61)
-        IR_LTB_y = Myed / mMbRd
-        IR_LTB_z = mCmz * mMzed / mMzRd
+        IR_LTB_y = Math.Abs(Myed) / mMbRd
+        IR_LTB_z = mCmz * Math.Abs(mMzed) / mMzRd
 
 
         ' kw falls from 0.7 as the warping utilisation rises.
-        mkwLTB = 0.7 - 0.2 * mMwed / mMwRd     'EN 1993-6 Eq (A.2)
-        mkzwLTB = 1 - mMzed / mMzRd          'EN 1993-6 Eq (A.3)
+        mkwLTB = 0.7 - 0.2 * Math.Abs(mMwed) / mMwRd     'EN 1993-6 Eq (A.2)
+        mkzwLTB = 1 - Math.Abs(mMzed) / mMzRd          'EN 1993-6 Eq (A.3)
         ' ka grows without bound as My.Ed approaches Mcr and turns negative once My.Ed exceeds
         ' Mcr.
-        mkaLTB = 1 / (1 - Myed / mMcr) 'EN 1993-6 Eq (A.4)
-        IR_LTB_w = mkwLTB * mkzwLTB * mkaLTB * mMwed / mMwRd
+        mkaLTB = 1 / (1 - Math.Abs(Myed) / mMcr) 'EN 1993-6 Eq (A.4)
+        IR_LTB_w = mkwLTB * mkzwLTB * mkaLTB * Math.Abs(mMwed) / mMwRd
         IR_LTB = IR_LTB_y + IR_LTB_z + IR_LTB_w
 
 
@@ -717,13 +717,13 @@ Public Class cTorsionCodeCheckPointEC3
         Dim fact As Double
         Select Case mS.Shape
             Case "I"
-                fact = Math.Sqrt(1 - mTt_StV / (1.25 * mFy / (Math.Sqrt(3))))
+                fact = Math.Sqrt(1 - Math.Abs(mTt_StV) / (1.25 * mFy / (Math.Sqrt(3))))
             Case "["
                 mTt_Warp = -mEyoung * mS.AISCtorsion_Sw2 * mP3 / mS.tweb      'P705 11.10 (4.30)      Mw.Ed = -E.Iw.phi'''
-                fact = Math.Sqrt(1 - mTt_StV / (1.25 * mFy / Math.Sqrt(3))) - mTt_Warp / (mFy / Math.Sqrt(3))
+                fact = Math.Sqrt(1 - Math.Abs(mTt_StV) / (1.25 * mFy / Math.Sqrt(3))) - Math.Abs(mTt_Warp) / (mFy / Math.Sqrt(3))
         End Select
 
-        ' A negative twist rate makes the root exceed 1, so capacity is never raised above Vpl.Rd.
+        ' The stresses enter as magnitudes, so the factor is at most 1 and V.Rd never exceeds Vpl.Rd.
         If fact < 1 Then
             mVRd = fact * mVPlRd
         Else
@@ -810,7 +810,7 @@ Public Class cTorsionCodeCheckPointEC3
 
 
         ' The ratio uses whichever of the torsion-reduced or buckling resistance was set last.
-        IR_WebShear = Vyed / mVRd
+        IR_WebShear = Math.Abs(Vyed) / mVRd
         s = " V.Ed/Vc.Rd = " & Format(IR_WebShear, "0.00")
         AddCalcDetails(s)
         s = ""

@@ -78,9 +78,10 @@ Partial Public Class frmTorsionDev
         End Get
         Set(ByVal value As cSectionProperties)
             mS = value
-            ' mS is assigned before the display refresh so DisplaySectionData sees the new
+            ' mS is assigned before GetFy and the display refresh so both see the new
             ' section. The refresh runs on every assignment, even when the same object is set
             ' again.
+            GetFy()
             DisplaySectionData()
         End Set
     End Property

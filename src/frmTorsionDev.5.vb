@@ -90,6 +90,8 @@ Partial Public Class frmTorsionDev
         If mLoadCase > 0 Then
             If lsvLoadCases.Items.Count > 0 Then
                 lsvLoadCases.Select()
+                lsvLoadCases.Items(mLoadCase).Focused = True
+                lsvLoadCases.SelectedItems.Clear()
                 lsvLoadCases.Items(mLoadCase).Selected = True
                 picLoadcase.Image = imgListLoadCases.Images(mLoadCase)               'Set the image
                 lblLoadCase.Visible = False

@@ -112,6 +112,7 @@ Partial Public Class frmTorsionDev
 
     Private Sub cmdAnalyse2D_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles cmdAnalyse2D.Click
 
+        mUseCheckPointsTable = False
         Call Run2DAnalysisCheck()
 
     End Sub
@@ -266,6 +267,11 @@ Partial Public Class frmTorsionDev
 
         frmTableB3_Cmz.Show()
 
+    End Sub
+
+    Private Sub Button1_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Button1.Click
+        txtLb_LTB.Text = ""
+        txtLb_LTB.Focus()
     End Sub
 
     Private Sub cmdHelpChannels_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles cmdHelpChannels.Click

@@ -70,6 +70,68 @@ Public Class TorsionTests
         ' Free end: no warping moment
         Assert.Equal("0.00", f.dgvResults.Rows(2).Cells(3).Value)
         Assert.Contains("Point 3.", f.txtCalcDetails.Text)
+        ' Signs must not lower a ratio. T = 10 kNm, a = (E.Iw/G.It)^0.5 = 2222.8 mm, T/2 each side of midspan.
+        ' Case 5: phi''(0) = T/2/(G.It.a) tanh(3000/2a), Mw.Ed = E.Iz/2.(h-tf)/2.phi'' = 14.81 of Mw.Rd = Wpl.z.fy/2 = 32.59 kNm.
+        f.txtTorque.Text = "10"
+        Assert.Equal({"0.45", "0.45"}, Check(f, 5, "0", "0"))
+        ' Case 3: phi'(0) = T/2/G.It (1 - 1/cosh(3000/a)), tau.t = G.tw.phi' = 58.9 MPa at both ends,
+        ' V.Rd = 693.1 (1 - 58.9/198.5)^0.5 = 581.3 kN, so 100 kN either way gives 0.17.
+        Assert.Equal({"0.17", "0.17"}, Check(f, 3, "100", "-100"))
+        f.Close()
+    End Sub
+
+    ' Selects the case as a click does, puts My = 0 and the shears at x = 0 and 6000, runs, and gives the two IRmax.
+    Private Function Check(ByVal f As frmTorsionDev, ByVal loadCase As Integer, ByVal v0 As String, ByVal v1 As String) As String()
+        f.lsvLoadCases.Items(loadCase).Focused = True
+        f.lsvLoadCases.Items(loadCase).Selected = True
+        f.txtAlphaL.Text = "3000"
+        f.dgvFlexPoints.Rows.Clear()
+        f.dgvFlexPoints.Rows.Add("0", "0", v0)
+        f.dgvFlexPoints.Rows.Add("6000", "0", v1)
+        Return IRmax(f)
+    End Function
+
+    Private Function IRmax(ByVal f As frmTorsionDev) As String()
+        f.btnRunCheck.PerformClick()
+        Return {f.dgvResults.Rows(0).Cells(5).Value, f.dgvResults.Rows(1).Cells(5).Value}
+    End Function
+
+    <Fact>
+    Public Sub SavedFileReopensWithItsCase()
+        Dim path = IO.Path.Combine(IO.Path.GetTempPath(), "TorsionCase3.dat")
+        Dim f = TorsionWindow(5)
+        f.txtTorque.Text = "10"
+        Assert.Equal({"0.17", "0.17"}, Check(f, 3, "100", "-100"))
+        Dim callFile = Sub(g As frmTorsionDev, name As String) GetType(frmTorsionDev).GetMethod(name, Reflection.BindingFlags.NonPublic Or Reflection.BindingFlags.Instance).Invoke(g, {path})
+        callFile(f, "FileSave")
+        f.lsvLoadCases.Items(6).Focused = True
+        f.lsvLoadCases.Items(6).Selected = True
+        callFile(f, "FileRead")
+        Assert.Equal(3, f.lsvLoadCases.SelectedIndices.Cast(Of Integer).Single)
+        Assert.Equal({"0.17", "0.17"}, IRmax(f))
+        f.Close()
+        ' A fresh window, no case clicked yet
+        f = BS_EN_1993_2005.My.MyProject.Forms.frmTorsionDev
+        f.Show()
+        callFile(f, "FileRead")
+        Assert.Equal("Case 3", f.lblSelectedCase.Text)
+        Assert.Equal({"0.17", "0.17"}, IRmax(f))
+        f.Close()
+    End Sub
+
+    <Fact>
+    Public Sub UserSectionTakesFyOfItsFlange()
+        Dim f = TorsionWindow(1)
+        f.cmdUserSection.PerformClick()
+        Dim u = BS_EN_1993_2005.My.MyProject.Forms.frmUserSection
+        u.txtD.Text = "500" : u.txtB1.Text = "250" : u.txtT1.Text = "20" : u.txtB2.Text = "250" : u.txtT2.Text = "20" : u.txtTw.Text = "10"
+        u.cmdOK.PerformClick()
+        ' S 275 to EN 10025-2: 265 for 16 < t <= 40
+        Assert.Equal("265.0", f.lbl_Fy.Text)
+        ' "Clear" empties the effective length and puts the cursor there
+        f.Button1.PerformClick()
+        Assert.Equal("", f.txtLb_LTB.Text)
+        Assert.Same(f.txtLb_LTB, f.ActiveControl)
         f.Close()
     End Sub
 
