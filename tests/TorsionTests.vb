@@ -143,12 +143,25 @@ Public Class TorsionTests
         Dim a = BS_EN_1993_2005.My.MyProject.Forms.frmBeamAnalysisTorsion
         a.txtUDL.Text = "20"
         a.cmdAnalyse.PerformClick()
+        f.TabControl1.SelectedIndex = 0
+        f.btnRunCheck.PerformClick()
+        f.TabControl1.SelectedTab = f.TabPage2
         f.cmdAnalyse2D.PerformClick()
         Assert.Equal(10, f.dgvTop10.Rows.Count)
         ' UDL and uniform torque on forks: the largest ratio at midspan, then falling away from it
         Assert.Equal("90.00", f.dgvTop10.Rows(0).Cells(1).Value)
         Assert.InRange(Val(f.dgvTop10.Rows(0).Cells(0).Value), 2990, 3010)
         Assert.True(Val(f.dgvTop10.Rows(0).Cells(5).Value) >= Val(f.dgvTop10.Rows(9).Cells(5).Value))
+        ' Printed after a table check, the sheet has the ten rows only, and is blank above the footer
+        Dim b As New Bitmap(850, 1100)
+        Using g = Graphics.FromImage(b)
+            g.Clear(Color.White)
+            f.Print_Output(Nothing, New Printing.PrintPageEventArgs(g, New Rectangle(40, 15, 800, 1075), New Rectangle(0, 0, 850, 1100), New Printing.PageSettings))
+        End Using
+        Dim band = b.LockBits(New Rectangle(0, 800, 850, 200), Imaging.ImageLockMode.ReadOnly, Imaging.PixelFormat.Format32bppArgb)
+        Dim px(850 * 4 * 200 - 1) As Byte
+        Runtime.InteropServices.Marshal.Copy(band.Scan0, px, 0, px.Length)
+        Assert.True(px.All(Function(v) v = 255))
         a.Close()
         f.Close()
     End Sub
