@@ -124,19 +124,13 @@ Partial Public Class BSEN_19931_8_joints
             Next
 
             Dim RatioOv As Double
-            Dim LimitOv As Double
-            ' Converts the percentage to a ratio, so 70 becomes 0.7. Both limits are strict, so 70
-            ' fails when welded (limit 0.8) and passes otherwise (limit 0.6).
+            ' Converts the percentage to a ratio, so 70 becomes 0.7. The limit λov.lim (0.6, or 0.8
+            ' welded) only decides whether Calc_K_Olap adds the brace shear check (Table 9.30 note c).
             RatioOv = mOverlapRatio / 100
-            If mOverlapIsWelded Then
-                LimitOv = 0.8
-            Else
-                LimitOv = 0.6
-            End If
-            If LimitOv < RatioOv And RatioOv < 1 Then
+            If RatioOv <= 1 Then
             Else
                 cMsg = New cMessageJoint
-                cMsg.Message = "Table 9.30  note c  λov fails  λ ov.lim < λov < 1"
+                cMsg.Message = "Overlap ratio λov > 1"
                 mcMessages.Add(cMsg)
                 IsValid = False
             End If

@@ -439,13 +439,12 @@ Partial Public Class BSEN_19931_8_joints
                 ' angle
                 mTheta(1) = Val(txtIn_15.Text)
                 ' Angles are entered in degrees and stored in radians. Only values above 90 are
-                ' clamped, and the box is rewritten to show 90. Zero and negative angles pass
-                ' through unchanged.
+                ' clamped, and the box is rewritten to show 90 (which runs this case again), so the
+                ' angle is read back from the box. Zero and negative angles pass through unchanged.
                 If mTheta(1) > 90 Then
-                    mTheta(1) = 90
                     txtIn_15.Text = CStr(90)
                 End If
-                mTheta(1) = (Math.PI / 180) * mTheta(1)
+                mTheta(1) = (Math.PI / 180) * Val(txtIn_15.Text)
             Case 16
                 ' design load
                 mN_Ed(1) = Val(txtIn_16.Text) * 1000
@@ -476,10 +475,9 @@ Partial Public Class BSEN_19931_8_joints
                 mTheta(2) = Val(txtIn_25.Text)
                 ' Same clamp and conversion as for brace 1.
                 If mTheta(2) > 90 Then
-                    mTheta(2) = 90
                     txtIn_25.Text = CStr(90)
                 End If
-                mTheta(2) = (Math.PI / 180) * mTheta(2)
+                mTheta(2) = (Math.PI / 180) * Val(txtIn_25.Text)
             Case 26
                 ' design load
                 mN_Ed(2) = Val(txtIn_26.Text) * 1000
@@ -510,10 +508,9 @@ Partial Public Class BSEN_19931_8_joints
                 mTheta(3) = Val(txtIn_35.Text)
                 ' Same clamp and conversion as for brace 1.
                 If mTheta(3) > 90 Then
-                    mTheta(3) = 90
                     txtIn_35.Text = CStr(90)
                 End If
-                mTheta(3) = (Math.PI / 180) * mTheta(3)
+                mTheta(3) = (Math.PI / 180) * Val(txtIn_35.Text)
             Case 36
                 ' design load
                 mN_Ed(3) = Val(txtIn_36.Text) * 1000

@@ -669,7 +669,7 @@ Partial Public Class BSEN_19931_8_joints
         Else
             ans = 8.9 * kp * mBeta * (mGamma ^ 0.5) * mFy(0) * mt(0) ^ 2 / System.Math.Sin(theta)
         End If
-        fnc_K_ChordPlastification = ans / mGammaM5
+        fnc_K_ChordPlastification = ans * mQf / mGammaM5
     End Function
 
     Private Function fnc_K_ChordShear_NiRd(ByVal i As Short) As Double

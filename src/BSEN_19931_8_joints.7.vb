@@ -159,14 +159,13 @@ Partial Public Class BSEN_19931_8_joints
             mN_Rd(0) = fValue(4)
 
             ' Division of Doubles, so a zero N0.Rd gives Infinity or NaN rather than an exception.
-            mIR(0, 1) = mN_Ed(0) / mN_Rd(0)
+            mIR(0, 1) = Math.Abs(mN_Ed(0)) / mN_Rd(0)
         End If
 
     End Sub
 
     ''' <summary>
-    ''' KT joint. Brace 1 takes the least of the Table 9.6 checks; braces 2 and 3 take their chord
-    ''' punching shear value only.
+    ''' KT joint. Each brace takes the least of the Table 9.6 checks, as brace 1 of a K gap joint.
     ''' </summary>
     Private Sub Calc_KT()
         'Table 9.6
@@ -174,50 +173,43 @@ Partial Public Class BSEN_19931_8_joints
         Dim fmin As Double
         Dim fValue(8) As Double
         Dim fText(8) As String
-        Dim i As Short
+        Dim i, bv As Short
         Dim listMsg As String
 
-        fValue(1) = mSectionFactor * fnc_K_ChordPlastification(mTheta(1))
-        fText(1) = "Chord plastification" : listMsg = "N1.Rd = " & Format(fValue(1) * mcvP, "0.00") & "        " & fText(1) : AddCalcDetails(listMsg)
-        fValue(2) = mSectionFactor * fnc_K_ChordShear_NiRd(1)
-        fText(2) = "Chord shear" : listMsg = "N1.Rd = " & Format(fValue(2) * mcvP, "0.00") & "        " & fText(2) : AddCalcDetails(listMsg)
         mN_Rd(0) = fnc_K_ChordShear_N0Rd()
-        fValue(3) = mSectionFactor * fnc_K_BraceFailure(1)
-        fText(3) = "Brace failure" : listMsg = "N1.Rd = " & Format(fValue(3) * mcvP, "0.00") & "        " & fText(3) : AddCalcDetails(listMsg)
+        For bv = 1 To 3
+            fValue(1) = mSectionFactor * fnc_K_ChordPlastification(mTheta(bv))
+            fText(1) = "Chord plastification" : listMsg = "N" & bv & ".Rd = " & Format(fValue(1) * mcvP, "0.00") & "        " & fText(1) : AddCalcDetails(listMsg)
+            fValue(2) = mSectionFactor * fnc_K_ChordShear_NiRd(bv)
+            fText(2) = "Chord shear" : listMsg = "N" & bv & ".Rd = " & Format(fValue(2) * mcvP, "0.00") & "        " & fText(2) : AddCalcDetails(listMsg)
+            fValue(3) = mSectionFactor * fnc_K_BraceFailure(bv)
+            fText(3) = "Brace failure" : listMsg = "N" & bv & ".Rd = " & Format(fValue(3) * mcvP, "0.00") & "        " & fText(3) : AddCalcDetails(listMsg)
 
-        fValue(4) = mSectionFactor * fnc_K_ChordPunch(1)                    'Chord punching shear check Table 9.12
-        fText(4) = "Chord punching shear" : listMsg = "N1.Rd = " & Format(fValue(4) * mcvP, "0.00") & "        " & fText(4) : AddCalcDetails(listMsg)
+            fValue(4) = mSectionFactor * fnc_K_ChordPunch(bv)                    'Chord punching shear check Table 9.12
+            fText(4) = "Chord punching shear" : listMsg = "N" & bv & ".Rd = " & Format(fValue(4) * mcvP, "0.00") & "        " & fText(4) : AddCalcDetails(listMsg)
 
-        fmin = fValue(1)
-        For i = 2 To 3
-            If fValue(i) < fmin Then fmin = fValue(i)
-        Next i
-        mN_Rd(1) = fmin
-        For i = 1 To 3
-            If mN_Rd(1) = fValue(i) Then mN_Rd_case(1) = fText(i)
-        Next i
-        ' Punching shear enters the minimum only for bi <= b0 - 2t0, even though it is always
-        ' calculated and listed above.
-        If mB(1) <= mB(0) - 2 * mt(0) Then
-            listMsg = "b <= (b0-2t0)   Chord punching shear must be checked" : AddCalcDetails(listMsg)
-            mN_Rd(1) = Math.Min(mN_Rd(1), fValue(4))
-            If mN_Rd(1) = fValue(4) Then mN_Rd_case(1) = "Chord punching shear"
-        Else
-            listMsg = "Chord punching shear need not be checked" : AddCalcDetails(listMsg)
-        End If
+            fmin = fValue(1)
+            For i = 2 To 3
+                If fValue(i) < fmin Then fmin = fValue(i)
+            Next i
+            mN_Rd(bv) = fmin
+            For i = 1 To 3
+                If mN_Rd(bv) = fValue(i) Then mN_Rd_case(bv) = fText(i)
+            Next i
+            ' Punching shear enters the minimum only for bi <= b0 - 2t0, even though it is always
+            ' calculated and listed above.
+            If mB(bv) <= mB(0) - 2 * mt(0) Then
+                listMsg = "b <= (b0-2t0)   Chord punching shear must be checked" : AddCalcDetails(listMsg)
+                mN_Rd(bv) = Math.Min(mN_Rd(bv), fValue(4))
+                If mN_Rd(bv) = fValue(4) Then mN_Rd_case(bv) = "Chord punching shear"
+            Else
+                listMsg = "Chord punching shear need not be checked" : AddCalcDetails(listMsg)
+            End If
 
-        listMsg = " " : AddCalcDetails(listMsg)
-        listMsg = "Brace minimum axial resistance kN" : AddCalcDetails(listMsg)
-        listMsg = "N1.Rd = " & Format(mN_Rd(1) * mcvP, "0.00") & "        " & mN_Rd_case(1) : AddCalcDetails(listMsg)
-        'Brace 2
-        fValue(5) = mSectionFactor * fnc_K_ChordPunch(2)                    'Chord punching shear check 1 Table 9.13
-        fText(5) = "Chord punching shear" : listMsg = "N2.Rd = " & Format(fValue(5) * mcvP, "0.00") & "        " & fText(4) : AddCalcDetails(listMsg)
-        mN_Rd(2) = fValue(5)
-
-        'Brace 3
-        fValue(6) = mSectionFactor * fnc_K_ChordPunch(3)                    'Chord punching shear check 2 Table 9.13
-        fText(6) = "Chord punching shear" : listMsg = "N3.Rd = " & Format(fValue(6) * mcvP, "0.00") & "        " & fText(4) : AddCalcDetails(listMsg)
-        mN_Rd(3) = fValue(6)
+            listMsg = " " : AddCalcDetails(listMsg)
+            listMsg = "Brace minimum axial resistance kN" : AddCalcDetails(listMsg)
+            listMsg = "N" & bv & ".Rd = " & Format(mN_Rd(bv) * mcvP, "0.00") & "        " & mN_Rd_case(bv) : AddCalcDetails(listMsg)
+        Next bv
 
         Dim lN1i, lN2i, lN3i As Double
         ' Math.Sin works in radians, so mTheta must already hold radians by this point.
@@ -226,8 +218,8 @@ Partial Public Class BSEN_19931_8_joints
         lN3i = mN_Ed(3) * Math.Sin(mTheta(3))
         ' Signs are kept, so brace forces of opposite sense reduce each other. The report lines
         ' take Abs only for display.
-        mIR(1, 4) = (lN1i + lN3i) / mN_Rd(1)
-        mIR(1, 5) = lN2i / mN_Rd(1)
+        mIR(1, 4) = (lN1i + lN3i) / (mN_Rd(1) * Math.Sin(mTheta(1)))
+        mIR(1, 5) = lN2i / (mN_Rd(1) * Math.Sin(mTheta(1)))
         mIR(1, 1) = Math.Abs(mN_Ed(1)) / mN_Rd(1)
         mIR(2, 1) = Math.Abs(mN_Ed(2)) / mN_Rd(2)
         mIR(3, 1) = Math.Abs(mN_Ed(3)) / mN_Rd(3)
@@ -242,8 +234,8 @@ Partial Public Class BSEN_19931_8_joints
         listMsg = "N2.Rd = " & Format(mN_Rd(2) * mcvP, "0.00") : AddCalcDetails(listMsg)
         listMsg = "N3.Rd = " & Format(mN_Rd(3) * mcvP, "0.00") : AddCalcDetails(listMsg)
         listMsg = "" : AddCalcDetails(listMsg)
-        listMsg = "N1.Ed.sin(Ɵ1) +  N3.Ed.sin(Ɵ3)  / N1.Ed.sin(Ɵ1)  = " & Math.Abs(mIR(1, 4)).ToString("0.000") : AddCalcDetails(listMsg)
-        listMsg = "N2.Ed.sin(Ɵ2)/ N1.Ed.sin(Ɵ1)  = " & Math.Abs(mIR(1, 5)).ToString("0.000") : AddCalcDetails(listMsg)
+        listMsg = "(N1.Ed.sin(Ɵ1) +  N3.Ed.sin(Ɵ3))  / N1.Rd.sin(Ɵ1)  = " & Math.Abs(mIR(1, 4)).ToString("0.000") : AddCalcDetails(listMsg)
+        listMsg = "N2.Ed.sin(Ɵ2)/ N1.Rd.sin(Ɵ1)  = " & Math.Abs(mIR(1, 5)).ToString("0.000") : AddCalcDetails(listMsg)
 
         listMsg = "Abs(N1.Ed)/N1.Rd = " & mIR(1, 1).ToString("0.000") : AddCalcDetails(listMsg)
         listMsg = "Abs(N2.Ed)/N2.Rd = " & mIR(2, 1).ToString("0.000") : AddCalcDetails(listMsg)
@@ -284,12 +276,12 @@ Partial Public Class BSEN_19931_8_joints
 
         If lov >= 0.25 And lov <= 0.5 Then
             If mIsRHSbrace Then
-                ' Example: lov = 0.5, hi = 100, beff = 64, be.ov = 50, ti = 5 gives 400 + 64 + 50
-                ' - 20 = 494.
-                lbeff = 4 * lov * 2 * mH(li) + beff + mBe_ov - 4 * mt(li)
+                ' 2 hi λov / 50 with λov in per cent. Example: lov = 0.5, hi = 100, beff = 64, be.ov =
+                ' 50, ti = 5 gives 200 + 64 + 50 - 20 = 294.
+                lbeff = 4 * lov * mH(li) + beff + mBe_ov - 4 * mt(li)
             Else
                 ' 45/180*Pi is Pi/4.
-                lbeff = 45 / 180 * Math.PI * (2 * mH(li) + deff + deov - 4 * mt(li))
+                lbeff = 45 / 180 * Math.PI * (4 * lov * mH(li) + deff + deov - 4 * mt(li))
             End If
 
         ElseIf lov > 0.5 And lov < 1 Then
@@ -382,7 +374,7 @@ Partial Public Class BSEN_19931_8_joints
                 lBeff = (1 - lov) * 2 * mH(LI) + 1.8 * 4 * mt(LI)
                 Nuj_Rd = lfyj * mFy(LJ) * mt(LJ) / (Math.Sqrt(3) * Math.Sin(mTheta(LJ)))
                 lBeffj = 2 * mH(LJ) + Cs * 7.2 * mt(LJ)
-                Ns_Rd = Math.PI / (4 * Math.Sqrt(3)) * (Nui_Rd + lBeff) / mGammaM5
+                Ns_Rd = Math.PI / 4 * (Nui_Rd * lBeff + Nuj_Rd * lBeffj) / mGammaM5
             Else
                 MsgBox("Fall through In Table_9_30, CHS If lov = 1 ...", MsgBoxStyle.Critical, "Error")
             End If
@@ -440,12 +432,8 @@ Partial Public Class BSEN_19931_8_joints
         mIR(5, 2) = Math.Abs(mMip_Ed(0)) / lM0_Rd
 
 
-        ' Called before the limit test so that lNs_Rd and lCs have values for the report lines
-        ' below. When lov is neither 1 nor above the limit, it shows the fall-through message box.
-        Table_9_30(lNs_Rd, lCs)
-
-
-        If mOverlapIsWelded Then lnOv = True
+        ' lov.lim: the brace shear check applies only above it (Table 9.30 note c).
+        If mOverlapIsWelded Then lnOv = 0.8 Else lnOv = 0.6
         If lnOv < lov Then
             Call Table_9_30(lNs_Rd, lCs)
 

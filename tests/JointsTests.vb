@@ -24,6 +24,11 @@ Public Class JointsTests
             Assert.Equal("N1.Rd    = 522.66   (Chord plastification)", f.lblOut_5.Text)
             Assert.Equal("0.49", f.lblRes_14.Text)
             Assert.Equal(Color.Lime, f.lblPassFail_0.BackColor)
+            ' 120 degrees is taken as 90. N0 = 0, beta = eta = 0.6: fy0 t0^2 / (1 - beta) (2 eta + 4 sqrt(1 - beta))
+            f.txtIn_06.Text = "0" : f.txtIn_07.Text = "0" : f.txtIn_15.Text = "120"
+            Assert.Equal("90", f.txtIn_15.Text)
+            Assert.False(f.lblerror.Visible)
+            Assert.Equal("N1.Rd    = 331.02   (Chord plastification)", f.lblOut_5.Text)
         End Using
     End Sub
 
@@ -37,10 +42,13 @@ Public Class JointsTests
 
     <Fact>
     Public Sub KGapJointChecksBothBracesAndChordShear()
-        Using f = Joint(2, False, Chord & Brace1 & Brace2 & "06=500 gap=40")
-            Assert.Equal("N2.Rd    = 847.78   (Chord plastification)", f.lblOut_6.Text)
-            Assert.Equal("0.12", f.lblRes_24.Text)
-            Assert.Equal("0.19", f.lblRes_34.Text)
+        Using f = Joint(2, False, Chord & Brace1 & Brace2 & "06=-2550 07=0 16=400 26=-400 gap=40")
+            ' Chord in tension: n0 = 2550 kN / (A0 fy0) = 0.990, Qf = (1 - n0)^0.1 = 0.632 on 847.78
+            Assert.Equal("N2.Rd    = 535.63   (Chord plastification)", f.lblOut_6.Text)
+            Assert.Equal("0.75", f.lblRes_24.Text)
+            ' |N0.Ed| / N0.gap.Rd, (A0 - Av) fy0 + Av fy0 sqrt(1 - (V / Vpl)^2) = 2497.73 kN
+            Assert.Equal("1.02", f.lblRes_34.Text)
+            Assert.Equal(Color.Red, f.lblPassFail_2.BackColor)
         End Using
     End Sub
 
@@ -54,19 +62,46 @@ Public Class JointsTests
 
     <Fact>
     Public Sub KOverlapJointChordRatioTakesTheChordForce()
-        Using f = Joint(3, False, Chord & Brace1 & Brace2 & "olap=70")
+        Dim said As String = ""
+        Dim t As New Timer With {.Interval = 200}
+        AddHandler t.Tick, Sub()
+                               For Each box As Form In Application.OpenForms.Cast(Of Form).ToList()
+                                   If box.Modal Then said &= box.Text : box.Close()
+                               Next
+                           End Sub
+        t.Start()
+        Using f = Joint(3, False, Chord & Brace1 & Brace2 & "olap=70 26=100")
             Assert.Equal("0.12", f.lblRes_14.Text)
             ' |N0.Ed| / (A0 fy0) = 500 kN / (7257 mm2 x 355 MPa)
             Assert.Equal("0.19", f.lblRes_31.Text)
+            ' 40 %, valid (25 % <= lov): fyi ti (beff + be.ov + 2 hi lov / 50 - 4 ti) = 2130 (100 + 60 + 192 - 24)
+            f.txtIn_olap.Text = "40"
+            Assert.Equal("Ni.Rd    = 698.64   (O'lapping brace i (1))", f.lblOut_5.Text)
+            ' CHS d120x6: pi/4 fyi ti (deff + de.ov + 2 di lov / 50 - 4 ti), deff 100, de.ov 72
+            f.optBraceType_1.Checked = True
+            Assert.Equal("Ni.Rd    = 568.79   (O'lapping brace i (1))", f.lblOut_5.Text)
+            ' 70 % > lov.lim 60 %: (Ni + Nj) cos 45 / Ns.Rd, Ns.Rd = pi/4 (Nu,i lb,i + Nu,j lb,j) = 761.85 kN
+            f.txtIn_olap.Text = "70"
+            Assert.Equal("0.19", f.lblRes_43.Text)
         End Using
+        t.Stop()
+        Assert.Equal("", said)
     End Sub
 
     <Fact>
     Public Sub KTJointChecksVerticalComponentSums()
-        Using f = Joint(4, False, Chord & Brace1 & Brace2 & "31=120 32=120 33=6 35=90 36=50 gap=40")
-            Assert.Equal("0.06", f.lblRes_34.Text)
-            Assert.Equal("0.20", f.lblRes_43.Text)
-            Assert.Equal("0.12", f.lblRes_45.Text)
+        Using f = Joint(4, False, Chord & Brace1 & Brace2 & "07=0 31=100 32=100 33=3 35=120 36=450 gap=40")
+            ' Qf = (1 - 500 kN / (A0 fy0))^0.1 = 0.979: 8.9 beta sqrt(gamma) fy0 t0^2 / sin 45 Qf, beta = 680 / 1200
+            Assert.Equal("N1.Rd    = 783.59   (Chord plastification)", f.lblOut_5.Text)
+            ' Brace 3 failure: fy t3 (2 h3 - 4 t3 + b3 + beff) = 355 x 3 x 388 = 413.22 kN
+            Assert.Equal("1.09", f.lblRes_34.Text)
+            ' (N1 sin 45 + N3 sin 90) / (N1.Rd sin 45), the same in the calculation details
+            Assert.Equal("0.94", f.lblRes_43.Text)
+            Assert.Equal("0.13", f.lblRes_45.Text)
+            f.cmdViewCalcDetails.PerformClick()
+            Using d = Application.OpenForms.OfType(Of frmCodeData).Last
+                Assert.Contains("/ N1.Rd.sin(Ɵ1)  = 0.940", d.txtData.Text)
+            End Using
         End Using
     End Sub
 
