@@ -598,12 +598,12 @@ Public Class cBSEN_1993_AngleCheck
         ' Units: kN × 1000 gives N and kNm × 10⁶ gives Nmm, so stresses are in N/mm². Example: N =
         ' 100 kN on A = 1000 mm² gives 100 N/mm².
         f_axial = mN_Ed * cv / mS.Area
-        ' These must use the still-signed resolved moments; the signed moduli and the opposite
-        ' sign on f_bv2 place each point on the correct side of each axis.
+        ' These must use the still-signed resolved moments; the signed moduli place each point on
+        ' the correct side of each axis.
         f_bu1 = -mMuu_Ed * cu / mS.EC_Wel_uu1
         f_bu2 = -mMuu_Ed * cu / mS.EC_Wel_uu2
         f_bv1 = -mMvv_Ed * cu / mS.EC_Wel_vv1
-        f_bv2 = mMvv_Ed * cu / mS.EC_Wel_vv2
+        f_bv2 = -mMvv_Ed * cu / mS.EC_Wel_vv2
 
         mf_1 = f_axial + f_bu1 + f_bv1
         mf_2 = f_axial + f_bu2 + f_bv2

@@ -452,6 +452,7 @@ Partial Public Class frmAngleMain
             txtJointD0.Text = sr.ReadLine()
 
         End Using
+        RecalculateAll()
 
         Me.Text = mTitle & " File = " & fname
 

@@ -977,7 +977,7 @@ Partial Class frmAngleMain
         Me.lblShowFy.Location = New System.Drawing.Point(199, 389)
         Me.lblShowFy.Margin = New System.Windows.Forms.Padding(4, 0, 4, 0)
         Me.lblShowFy.Name = "lblShowFy"
-        Me.lblShowFy.Size = New System.Drawing.Size(60, 14)
+        Me.lblShowFy.Size = New System.Drawing.Size(60, 17)
         Me.lblShowFy.TabIndex = 140
         '
         'lblSection

@@ -39,14 +39,22 @@ Public Class AngleWindowTests
         Assert.Equal(c.IR_6_17_Y.ToString("0.00"), f.lblResults_FvY.Text)
         Assert.True(c.IRtermN > 0.1 And c.IRtermMu > 0.1)
         Assert.Equal(If(c.IRtermN + c.IRtermMu + c.IRtermMv <= 1, Color.LightGreen, Color.Red), f.lblPassFail_62.BackColor)
+        ' The Fy line is tall enough for its font to be drawn
+        Assert.True(f.lblShowFy.Height >= f.lblShowFy.Font.Height)
 
+        ' 100x75x8: both toes lie on the same side of v-v (u = 16.52 and 33.66 mm, Iv = 349376 mm4),
+        ' Mv.Ed = -2 sin 28.99 - cos 28.99 = -1.844 kNm stresses both alike; f.2 = 44.91 + 41.80 + 177.64 > 0
+        f.lstSections.SelectedIndex = 3
         ' Annex BB.1.2 needs the y-y and z-z lengths
         f.chkUseBB_1_2.Checked = True
         Assert.True(f.txtLcYY.Enabled)
         Assert.Equal("Column Lc.y or Lc.x <= 0", f.lblError.Text)
 
         f.cmdViewCalcs.PerformClick()
-        Assert.Contains("Summary of code checks", Application.OpenForms.OfType(Of frmCodeData).Last.txtData.Text)
+        Dim calcs As String = Application.OpenForms.OfType(Of frmCodeData).Last.txtData.Text
+        Assert.Contains("Summary of code checks", calcs)
+        Assert.Contains(" fbv.1 = 87.17   fbv.2 = 177.64", calcs)
+        Assert.Contains("Short leg is in compression", calcs)
         f.mnuExit.PerformClick()
         Assert.True(f.IsDisposed)
     End Sub
@@ -82,15 +90,17 @@ Public Class AngleWindowTests
             Dim f = OpenWindow()
             f.lstSections.SelectedIndex = 1
             If isUser Then
+                ' saved with no loads, so reading the file changes no load box
                 f.TabControl1.SelectedIndex = 1
                 f.txtUserData_D.Text = "120"
                 f.txtUserData_B.Text = "80"
-                f.txtUserData_t.Text = "8"
+                f.txtUserData_t.Text = "10"
                 f.cmdRunUserSection.PerformClick()
+            Else
+                f.txtPax.Text = "50"
+                f.txtMyy.Text = "1.5"
+                f.txtLcVV.Text = "1200"
             End If
-            f.txtPax.Text = "50"
-            f.txtMyy.Text = "1.5"
-            f.txtLcVV.Text = "1200"
             CallPrivate(f, "FileSave", path)
             Dim section As String = f.lblSection.Text
             Dim sum As String = f.lbl62_sum.Text
@@ -99,9 +109,9 @@ Public Class AngleWindowTests
             Dim g = OpenWindow()
             CallPrivate(g, "FileRead", path)
             Assert.Equal(section, g.lblSection.Text)
-            Assert.Equal(If(isUser, "120x80x8 RSA", g.lstSections.Items(1).ToString), g.lblSection.Text)
-            Assert.Equal("1.5", g.txtMyy.Text)
-            Assert.Equal("1200", g.txtLcVV.Text)
+            Assert.Equal(If(isUser, "120x80x10 RSA", g.lstSections.Items(1).ToString), g.lblSection.Text)
+            Assert.Equal(If(isUser, "", "1.5"), g.txtMyy.Text)
+            Assert.Equal(If(isUser, "", "1200"), g.txtLcVV.Text)
             Assert.Equal(sum, g.lbl62_sum.Text)
             g.Close()
         Next
