@@ -39,7 +39,7 @@ Public Class CodeRunTests
     <Fact>
     Public Sub RolledBeamLTBGivesHandWorkedMbRd()
         ' 457x191x67 UB S275, Lcr.LTB = 5 m, C1 = 1, C2 = 0: Mcr = 326.0 kNm, lambda.LT = 1.114,
-        ' h/b = 2.39: curve c (0.49), 6.3.2.3: phi.LT = 1.158, chi.LT = 0.572, Mb.Rd = 231.3 kNm.
+        ' h/b = 2.39: curve c (0.49), 6.3.2.3: phi.LT = 1.140, chi.LT = 0.572, Mb.Rd = 231.3 kNm.
         Dim f = Member("457x191x67 UB", "S 275", 5000, 0, 0, 200, 0)
         Assert.Equal(0, f.lstErrors.Items.Count)
         Assert.InRange(Value(f.lbl_add_data_5), 325.9, 326.1)
@@ -47,6 +47,19 @@ Public Class CodeRunTests
         ' (6.61) with N = 0: kyy = Cmy = 0.9; 0.9 x 200 / 231.3 = 0.78
         Assert.Equal("0.78", f.lbl_res_15.Text)
         Assert.Equal(Color.LightGreen, f.lblPass_Fail_2.BackColor)
+    End Sub
+
+    <Fact>
+    Public Sub ViewCalculationDetailsShowsTheCheckMade()
+        Dim f = Member("457x191x67 UB", "S 275", 5000, 0, 0, 200, 0)
+        RemoveHandler f.Load, DirectCast([Delegate].CreateDelegate(GetType(EventHandler), f, "frmMain_Load"), EventHandler)
+        f.Show()
+        f.cmdMoreData.PerformClick()
+        Dim d = Application.OpenForms.OfType(Of frmCodeData)().Last()
+        ' chi.LT = 0.5723, Wpl.y = 1470 cm3: Mb.Rd = 231.34 kNm
+        Assert.Contains("= 231.34 kNm   (6.55)", d.txtData.Text)
+        d.Close()
+        f.Close()
     End Sub
 
     <Fact>

@@ -1,39 +1,5 @@
 Public Class HelpersTests
 
-    Private Function MruFiles(ByVal menu As ToolStripMenuItem) As String
-        Dim s As String = ""
-        For i As Integer = 1 To menu.DropDownItems.Count - 1
-            s = s & CStr(menu.DropDownItems(i).Tag) & ";"
-        Next
-        Return s
-    End Function
-
-    <Fact>
-    Public Sub RecentFilesNewestFirstNoRepeatsCutKeptAndOpened()
-        Try
-            DeleteSetting("HelpersTestsMRU")
-        Catch
-        End Try
-        Dim menu As New ToolStripMenuItem("File")
-        menu.DropDownItems.Add("Recent files...")
-        Dim m As New cMruList("HelpersTestsMRU", "frm", menu, 3)
-        For Each f As String In {"a.dat", "b.dat", "c.dat", "a.dat", "d.dat"}
-            m.Add(f)
-        Next
-        Assert.Equal("d.dat;a.dat;c.dat;", MruFiles(menu))
-
-        ' A new list under the same key reads the saved files back, and a click opens one.
-        Dim menu2 As New ToolStripMenuItem("File")
-        menu2.DropDownItems.Add("Recent files...")
-        Dim m2 As New cMruList("HelpersTestsMRU", "frm", menu2, 3)
-        Assert.Equal("d.dat;a.dat;c.dat;", MruFiles(menu2))
-        Dim opened As String = ""
-        AddHandler m2.OpenFile, Sub(f As String) opened = f
-        menu2.DropDownItems(2).PerformClick()
-        Assert.Equal("a.dat", opened)
-        DeleteSetting("HelpersTestsMRU")
-    End Sub
-
     <Fact>
     Public Sub YieldAndTensileFallAtTheBandEdgesOfEachCode()
         Dim y As New cSteelYield

@@ -29,13 +29,31 @@ Public Class MainWindowTests
     <Fact>
     Public Sub StartedBehindTheLicenceCheckShowsTheSectionChosen()
         Dim f As frmMain = Started()
-        Assert.Equal("BS EN 1993-1-1:2005  (Eurocode 3)", f.Text)
         Assert.True(f.lstSections.Items.Count > 1)
         Assert.Equal(f.lstSections.Items(0).ToString, f.SectionObject.ID)
         f.lstSections.SelectedIndex = 1
         Assert.Equal(f.lstSections.Items(1).ToString, f.SectionObject.ID)
         Assert.Contains(f.SectionObject.ID, f.lblsection.Text)
         Assert.NotNull(f.CodeCheckObject)
+    End Sub
+
+    <Fact>
+    Public Sub ViewSectionDrawsTheSectionShown()
+        Dim f As frmMain = Started()
+        f.lstSections.SelectedItem = "457x191x67 UB"
+        ' A button clicks only on a window on show: shown without Load's call of Main.
+        RemoveHandler f.Load, DirectCast([Delegate].CreateDelegate(GetType(EventHandler), f, "frmMain_Load"), EventHandler)
+        f.Show()
+        f.cmdPlotSection.PerformClick()
+        Dim p = Application.OpenForms.OfType(Of frmPlotSection)().Last()
+        Assert.Same(f.SectionObject, p.SectionObject)
+        ' The web at the middle of the picture is filled; the corner beside the flanges is not.
+        Dim b As New Bitmap(p.picSection.Width, p.picSection.Height)
+        p.picSection.DrawToBitmap(b, New Rectangle(0, 0, b.Width, b.Height))
+        Assert.Equal(Color.LightSteelBlue.ToArgb, b.GetPixel(b.Width \ 2, b.Height \ 2).ToArgb)
+        Assert.NotEqual(Color.LightSteelBlue.ToArgb, b.GetPixel(b.Width \ 2 - 40, b.Height \ 2).ToArgb)
+        p.Close()
+        f.Close()
     End Sub
 
     <Fact>

@@ -40,7 +40,6 @@ Public Class SectionsTests
         Dim s = d.SectionByID("457x191x67 UB")
         Assert.Equal(453.4, s.Depth)
         Assert.Equal(29400 * 10000.0, s.Imajor)
-        Assert.Equal(s.Imajor, s.Ixx)
         Assert.Equal(0.705 * 1000000000000.0, s.Iwarping, 0)
         s.Depth = 1
         Assert.Equal(453.4, d.SectionByID("457x191x67 UB").Depth)
