@@ -24,21 +24,22 @@ Public Class AngleWindowTests
         f.txtFvv_Y.Text = "10"
         f.txtLcVV.Text = "1500"
 
-        Dim c As New cBSEN_1993_AngleCheck
-        c.AngleSection = BaseCodeVB.SectionByID(f.lstSections.Items(0).ToString)
-        c.Fy = 275
-        c.N_Ed = 60
-        c.Myy_Ed = 2
-        c.Mzz_Ed = -1
-        c.Fv_Y_Ed = 10
-        c.lcVV = 1500
-        c.CodeCheck()
-        Assert.Equal(c.IRtermN.ToString("0.00"), f.lbl62_N.Text)
-        Assert.Equal(c.IRtermMu.ToString("0.00"), f.lbl62_Muu.Text)
-        Assert.Equal(c.IRtermMv.ToString("0.00"), f.lbl62_Mvv.Text)
-        Assert.Equal(c.IR_6_17_Y.ToString("0.00"), f.lblResults_FvY.Text)
-        Assert.True(c.IRtermN > 0.1 And c.IRtermMu > 0.1)
-        Assert.Equal(If(c.IRtermN + c.IRtermMu + c.IRtermMv <= 1, Color.LightGreen, Color.Red), f.lblPassFail_62.BackColor)
+        ' 6.3.1, curve b about v-v: Ncr = pi^2 E Iv / L^2, chi from (6.49); 6.2.5 with the least
+        ' elastic modulus of each axis; 6.2.6 Av = B.t. Moments resolved by theta into u-u and v-v.
+        Dim s = BaseCodeVB.SectionByID(f.lstSections.Items(0).ToString)
+        Dim lambda As Double = Math.Sqrt(s.Area * 275 / (Math.PI ^ 2 * 210000 * s.EC_Ivv / 1500 ^ 2))
+        Dim phi As Double = 0.5 * (1 + 0.34 * (lambda - 0.2) + lambda ^ 2)
+        Dim nbRd As Double = 1 / (phi + Math.Sqrt(phi ^ 2 - lambda ^ 2)) * s.Area * 275 / 1000
+        Dim mu As Double = 2 * Math.Cos(s.theta) - Math.Sin(s.theta), mv As Double = 2 * Math.Sin(s.theta) + Math.Cos(s.theta)
+        Dim muRd As Double = 275 * Math.Min(Math.Abs(s.EC_Wel_uu1), Math.Abs(s.EC_Wel_uu2)) / 1000000.0
+        Dim mvRd As Double = 275 * {Math.Abs(s.EC_Wel_vv1), Math.Abs(s.EC_Wel_vv2), Math.Abs(s.EC_Wel_vv3)}.Min / 1000000.0
+        Assert.Equal((60 / nbRd).ToString("0.00"), f.lbl62_N.Text)
+        Assert.Equal((mv / mvRd).ToString("0.00"), f.lbl62_Mvv.Text)
+        Assert.Equal((10 / (s.Breadth * s.thickness * 275 / Math.Sqrt(3) / 1000)).ToString("0.00"), f.lblResults_FvY.Text)
+        Dim sum As Double = Val(f.lbl62_N.Text) + Val(f.lbl62_Muu.Text) + Val(f.lbl62_Mvv.Text)
+        Assert.Equal(If(sum <= 1, Color.LightGreen, Color.Red), f.lblPassFail_62.BackColor)
+        f.cmdViewCalcs.PerformClick()
+        Assert.Contains("Bending u-u       6.12) = " & (mu / muRd).ToString("0.00"), Application.OpenForms.OfType(Of frmCodeData).Last.txtData.Text)
         ' The Fy line is tall enough for its font to be drawn
         Assert.True(f.lblShowFy.Height >= f.lblShowFy.Font.Height)
 
