@@ -24,29 +24,38 @@ Public Class AngleWindowTests
         f.txtFvv_Y.Text = "10"
         f.txtLcVV.Text = "1500"
 
-        Dim c As New cBSEN_1993_AngleCheck
-        c.AngleSection = BaseCodeVB.SectionByID(f.lstSections.Items(0).ToString)
-        c.Fy = 275
-        c.N_Ed = 60
-        c.Myy_Ed = 2
-        c.Mzz_Ed = -1
-        c.Fv_Y_Ed = 10
-        c.lcVV = 1500
-        c.CodeCheck()
-        Assert.Equal(c.IRtermN.ToString("0.00"), f.lbl62_N.Text)
-        Assert.Equal(c.IRtermMu.ToString("0.00"), f.lbl62_Muu.Text)
-        Assert.Equal(c.IRtermMv.ToString("0.00"), f.lbl62_Mvv.Text)
-        Assert.Equal(c.IR_6_17_Y.ToString("0.00"), f.lblResults_FvY.Text)
-        Assert.True(c.IRtermN > 0.1 And c.IRtermMu > 0.1)
-        Assert.Equal(If(c.IRtermN + c.IRtermMu + c.IRtermMv <= 1, Color.LightGreen, Color.Red), f.lblPassFail_62.BackColor)
+        ' 6.3.1, curve b about v-v: Ncr = pi^2 E Iv / L^2, chi from (6.49); 6.2.5 with the least
+        ' elastic modulus of each axis; 6.2.6 Av = B.t. Moments resolved by theta into u-u and v-v.
+        Dim s = BaseCodeVB.SectionByID(f.lstSections.Items(0).ToString)
+        Dim lambda As Double = Math.Sqrt(s.Area * 275 / (Math.PI ^ 2 * 210000 * s.EC_Ivv / 1500 ^ 2))
+        Dim phi As Double = 0.5 * (1 + 0.34 * (lambda - 0.2) + lambda ^ 2)
+        Dim nbRd As Double = 1 / (phi + Math.Sqrt(phi ^ 2 - lambda ^ 2)) * s.Area * 275 / 1000
+        Dim mu As Double = 2 * Math.Cos(s.theta) - Math.Sin(s.theta), mv As Double = 2 * Math.Sin(s.theta) + Math.Cos(s.theta)
+        Dim muRd As Double = 275 * Math.Min(Math.Abs(s.EC_Wel_uu1), Math.Abs(s.EC_Wel_uu2)) / 1000000.0
+        Dim mvRd As Double = 275 * {Math.Abs(s.EC_Wel_vv1), Math.Abs(s.EC_Wel_vv2), Math.Abs(s.EC_Wel_vv3)}.Min / 1000000.0
+        Assert.Equal((60 / nbRd).ToString("0.00"), f.lbl62_N.Text)
+        Assert.Equal((mv / mvRd).ToString("0.00"), f.lbl62_Mvv.Text)
+        Assert.Equal((10 / (s.Breadth * s.thickness * 275 / Math.Sqrt(3) / 1000)).ToString("0.00"), f.lblResults_FvY.Text)
+        Dim sum As Double = Val(f.lbl62_N.Text) + Val(f.lbl62_Muu.Text) + Val(f.lbl62_Mvv.Text)
+        Assert.Equal(If(sum <= 1, Color.LightGreen, Color.Red), f.lblPassFail_62.BackColor)
+        f.cmdViewCalcs.PerformClick()
+        Assert.Contains("Bending u-u       6.12) = " & (mu / muRd).ToString("0.00"), Application.OpenForms.OfType(Of frmCodeData).Last.txtData.Text)
+        ' The Fy line is tall enough for its font to be drawn
+        Assert.True(f.lblShowFy.Height >= f.lblShowFy.Font.Height)
 
+        ' 100x75x8: both toes lie on the same side of v-v (u = 16.52 and 33.66 mm, Iv = 349376 mm4),
+        ' Mv.Ed = -2 sin 28.99 - cos 28.99 = -1.844 kNm stresses both alike; f.2 = 44.91 + 41.80 + 177.64 > 0
+        f.lstSections.SelectedIndex = 3
         ' Annex BB.1.2 needs the y-y and z-z lengths
         f.chkUseBB_1_2.Checked = True
         Assert.True(f.txtLcYY.Enabled)
         Assert.Equal("Column Lc.y or Lc.x <= 0", f.lblError.Text)
 
         f.cmdViewCalcs.PerformClick()
-        Assert.Contains("Summary of code checks", Application.OpenForms.OfType(Of frmCodeData).Last.txtData.Text)
+        Dim calcs As String = Application.OpenForms.OfType(Of frmCodeData).Last.txtData.Text
+        Assert.Contains("Summary of code checks", calcs)
+        Assert.Contains(" fbv.1 = 87.17   fbv.2 = 177.64", calcs)
+        Assert.Contains("Short leg is in compression", calcs)
         f.mnuExit.PerformClick()
         Assert.True(f.IsDisposed)
     End Sub
@@ -82,15 +91,17 @@ Public Class AngleWindowTests
             Dim f = OpenWindow()
             f.lstSections.SelectedIndex = 1
             If isUser Then
+                ' saved with no loads, so reading the file changes no load box
                 f.TabControl1.SelectedIndex = 1
                 f.txtUserData_D.Text = "120"
                 f.txtUserData_B.Text = "80"
-                f.txtUserData_t.Text = "8"
+                f.txtUserData_t.Text = "10"
                 f.cmdRunUserSection.PerformClick()
+            Else
+                f.txtPax.Text = "50"
+                f.txtMyy.Text = "1.5"
+                f.txtLcVV.Text = "1200"
             End If
-            f.txtPax.Text = "50"
-            f.txtMyy.Text = "1.5"
-            f.txtLcVV.Text = "1200"
             CallPrivate(f, "FileSave", path)
             Dim section As String = f.lblSection.Text
             Dim sum As String = f.lbl62_sum.Text
@@ -99,9 +110,9 @@ Public Class AngleWindowTests
             Dim g = OpenWindow()
             CallPrivate(g, "FileRead", path)
             Assert.Equal(section, g.lblSection.Text)
-            Assert.Equal(If(isUser, "120x80x8 RSA", g.lstSections.Items(1).ToString), g.lblSection.Text)
-            Assert.Equal("1.5", g.txtMyy.Text)
-            Assert.Equal("1200", g.txtLcVV.Text)
+            Assert.Equal(If(isUser, "120x80x10 RSA", g.lstSections.Items(1).ToString), g.lblSection.Text)
+            Assert.Equal(If(isUser, "", "1.5"), g.txtMyy.Text)
+            Assert.Equal(If(isUser, "", "1200"), g.txtLcVV.Text)
             Assert.Equal(sum, g.lbl62_sum.Text)
             g.Close()
         Next
