@@ -120,7 +120,7 @@ Public Class TorsionTests
     End Sub
 
     <Fact>
-    Public Sub UserSectionTakesFyOfItsFlange()
+    Public Sub UserSectionAndCatalogueChoiceTakeFyOfTheirFlange()
         Dim f = TorsionWindow(1)
         f.cmdUserSection.PerformClick()
         Dim u = BS_EN_1993_2005.My.MyProject.Forms.frmUserSection
@@ -128,6 +128,13 @@ Public Class TorsionTests
         u.cmdOK.PerformClick()
         ' S 275 to EN 10025-2: 265 for 16 < t <= 40
         Assert.Equal("265.0", f.lbl_Fy.Text)
+        ' A catalogue channel chosen after it: the five channels listed, its data and Fy shown
+        f.cmdShape_C.PerformClick()
+        Assert.Equal(5, f.cboSections.Items.Count)
+        f.cboSections.SelectedItem = "260x90x35 PFC"
+        Assert.Equal("T = 14", f.Lbl_sec_data_3.Text)
+        Assert.Equal("section weight = 34.9 kg/m", f.lbl_sec_data_13.Text)
+        Assert.Equal("275.0", f.lbl_Fy.Text)
         ' "Clear" empties the effective length and puts the cursor there
         f.Button1.PerformClick()
         Assert.Equal("", f.txtLb_LTB.Text)
