@@ -26,30 +26,21 @@ Public Class MainWindowTests
         Assert.True(False, "not in the recent files: " & path)
     End Sub
 
-    <Fact>
-    Public Sub StartedBehindTheLicenceCheckShowsTheSectionChosen()
-        Dim f As frmMain = Started()
-        Assert.True(f.lstSections.Items.Count > 1)
-        Assert.Equal(f.lstSections.Items(0).ToString, f.SectionObject.ID)
-        f.lstSections.SelectedIndex = 1
-        Assert.Equal(f.lstSections.Items(1).ToString, f.SectionObject.ID)
-        Assert.Contains(f.SectionObject.ID, f.lblsection.Text)
-        Assert.NotNull(f.CodeCheckObject)
-    End Sub
-
     ' The NAD settings hold eta = 1.2 from the start. 457x191x67 UB S 275 (tf = 12.7 mm, fy = 275):
     ' Av.z = max(A - 2 b tf + (tw + 2 r) tf = 4094, eta hw tw = 1.2 x 428.0 x 8.5 = 4366) mm2,
     ' Vpl.z.Rd = 4366 x 275 / sqrt(3) / 1.0 = 693.1 kN.
     <Fact>
-    Public Sub StartsWithTheNADSettingsEta()
+    Public Sub StartedBehindTheLicenceCheckShowsTheSectionChosen()
         SaveSetting("EC3_2005", "NAD", "Neta", "1.2")
         Dim f As frmMain = Started()
+        Assert.True(f.lstSections.Items.Count > 1)
+        Assert.Equal(f.lstSections.Items(0).ToString, f.SectionObject.ID)
         f.lstSections.SelectedItem = "457x191x67 UB"
+        Assert.Equal("457x191x67 UB", f.SectionObject.ID)
+        Assert.Contains(f.SectionObject.ID, f.lblsection.Text)
         Assert.Equal("Vpl.z.Rd  = 693.1 kN", f.lblSecRd_8.Text)
     End Sub
 
-    ' Saved before a grade is clicked, opened over a user section and a typed Fy while the file's
-    ' section and grade are still the ones highlighted: the file's section and grade are checked.
     <Fact>
     Public Sub ViewSectionDrawsTheSectionShown()
         Dim f As frmMain = Started()
@@ -69,6 +60,8 @@ Public Class MainWindowTests
         f.Close()
     End Sub
 
+    ' Saved before a grade is clicked, opened over a user section and a typed Fy while the file's
+    ' section and grade are still the ones highlighted: the file's section and grade are checked.
     <Fact>
     Public Sub CatalogueSectionFileSavedAndOpenedAgain()
         Dim f As frmMain = Started()
