@@ -62,14 +62,8 @@ Public Class JointsTests
 
     <Fact>
     Public Sub KOverlapJointChordRatioTakesTheChordForce()
-        Dim said As String = ""
-        Dim t As New Timer With {.Interval = 200}
-        AddHandler t.Tick, Sub()
-                               For Each box As Form In Application.OpenForms.Cast(Of Form).ToList()
-                                   If box.Modal Then said &= box.Text : box.Close()
-                               Next
-                           End Sub
-        t.Start()
+        Dim said As New Text.StringBuilder
+        Dim t As Timer = MainWindowTests.ClosingBoxes(said)
         Using f = Joint(3, False, Chord & Brace1 & Brace2 & "olap=70 26=100")
             Assert.Equal("0.12", f.lblRes_14.Text)
             ' |N0.Ed| / (A0 fy0) = 500 kN / (7257 mm2 x 355 MPa)
@@ -85,7 +79,7 @@ Public Class JointsTests
             Assert.Equal("0.19", f.lblRes_43.Text)
         End Using
         t.Stop()
-        Assert.Equal("", said)
+        Assert.Equal("", said.ToString)
     End Sub
 
     <Fact>

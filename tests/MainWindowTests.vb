@@ -114,23 +114,30 @@ Public Class MainWindowTests
         Return s
     End Function
 
-    ' SecurityCheck's refusal is a message box: a timer reads and closes it, as a user would.
-    <Fact>
-    Public Sub SecurityCheckRefuses()
-        Dim said As String = ""
+    ' A started timer that reads and closes each message box (a modal window), as a user would,
+    ' noting its title in said.
+    Friend Shared Function ClosingBoxes(ByVal said As Text.StringBuilder) As Timer
         Dim t As New Timer With {.Interval = 200}
         AddHandler t.Tick, Sub()
                                For Each box As Form In Application.OpenForms.Cast(Of Form).ToList()
-                                   If box.Modal Then said &= box.Text : box.Close()
+                                   If box.Modal Then said.Append(box.Text) : box.Close()
                                Next
                            End Sub
         t.Start()
+        Return t
+    End Function
+
+    ' SecurityCheck's refusal is a message box.
+    <Fact>
+    Public Sub SecurityCheckRefuses()
+        Dim said As New Text.StringBuilder
+        Dim t As Timer = ClosingBoxes(said)
         Dim ok As Boolean = True
         SecurityCheck(ok)
         t.Stop()
         Assert.False(ok)
         Assert.Equal("", RegisteredUser)
-        Assert.Equal("Licence", said)
+        Assert.Equal("Licence", said.ToString)
     End Sub
 
 End Class
