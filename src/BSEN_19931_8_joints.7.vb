@@ -597,8 +597,8 @@ Partial Public Class BSEN_19931_8_joints
                     mC1 = 0.1
                 End If
             Else
-                'If bending exists on the chord
-                If mn0 = 0 Then
+                ' A compressed chord (n0 <= 0) takes C1 from beta; a chord in tension takes 0.1
+                If mn0 <= 0 Then
                     mC1 = Math.Max((0.5 - 0.5 * mBeta) * mBeta, 0.1)
                 Else
                     mC1 = 0.1

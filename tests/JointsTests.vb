@@ -49,6 +49,9 @@ Public Class JointsTests
             ' |N0.Ed| / N0.gap.Rd, (A0 - Av) fy0 + Av fy0 sqrt(1 - (V / Vpl)^2) = 2497.73 kN
             Assert.Equal("1.02", f.lblRes_34.Text)
             Assert.Equal(Color.Red, f.lblPassFail_2.BackColor)
+            ' Chord in compression: n0 = -0.58, C1 = max((0.5 - 0.5 beta) beta, 0.1) = 0.12, Qf = 0.901 on 847.78
+            f.txtIn_06.Text = "1500" : f.txtIn_gap.Text = "50"
+            Assert.Equal("N1.Rd    = 763.47   (Chord plastification)", f.lblOut_5.Text)
         End Using
     End Sub
 
