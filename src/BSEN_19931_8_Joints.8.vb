@@ -45,7 +45,7 @@ Partial Public Class BSEN_19931_8_joints
         End If
         'theta<30 degrees
         For I = 1 To mNumBraces
-            If mTheta(I) * 180 / Math.PI < 30 Then
+            If mTheta(I) * 180 / Math.PI < 29.9999 Then
                 cMsg = New cMessageJoint
                 cMsg.Message = " Ɵ " & I & " < 30 degrees"
                 mcMessages.Add(cMsg)
@@ -525,6 +525,7 @@ Partial Public Class BSEN_19931_8_joints
             cMsg = New cMessageJoint
             cMsg.Message = "Table 7.8, g < t1 + t2"
             mcMessages.Add(cMsg)
+            IsValid = False
         End If
         ' This is independent of the checks above. With β = 0.5 and b0 = 200, a gap above 150 that
         ' also exceeds t1 + t2 sets mTreatAsTwoY. The flag is reset to False earlier in each call.
@@ -747,6 +748,7 @@ Partial Public Class BSEN_19931_8_joints
         End If
 
         For I = 1 To mNumBraces
+            ep = Math.Sqrt(235 / mFy(I))
             If mIsRHSbrace Then
                 bmax = Math.Max(mB(I) - 2 * mt(I), mH(I) - 2 * mt(I))
 
