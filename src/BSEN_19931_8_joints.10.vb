@@ -186,6 +186,8 @@ Partial Public Class BSEN_19931_8_joints
       End Select
 
       y = y + 2 * lineHeight
+      fn.Dispose()
+      fnB.Dispose()
    End Sub
 
 
@@ -485,6 +487,20 @@ Partial Public Class BSEN_19931_8_joints
 
          End Try
       End If
+
+      pDGrey.Dispose()
+      pBLACK.Dispose()
+      pWhite.Dispose()
+      pWhiteDash.Dispose()
+      fntArial10.Dispose()
+      fntArial10b.Dispose()
+      fntArial12b.Dispose()
+      br1.Dispose()
+      br2.Dispose()
+      brDarkBlue.Dispose()
+      brDarkRed.Dispose()
+      brWhite.Dispose()
+      g.Dispose()
 
       Return mBMP
    End Function

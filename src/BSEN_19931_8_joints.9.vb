@@ -390,6 +390,9 @@ Partial Class BSEN_19931_8_joints
         e.Graphics.DrawString(General1.Footer1, prFont, Brushes.Black, xOffset, y) : y += dy
         e.Graphics.DrawString(General1.Footer2, prFont, Brushes.Black, xOffset, y) : y += dy
         e.Graphics.DrawString(General1.Footer3, prFont, Brushes.Black, xOffset, y) : y += dy
+        prFont.Dispose()
+        prFontB.Dispose()
+        prFontU.Dispose()
     End Sub
 
     ''' <summary>
@@ -567,5 +570,7 @@ Partial Class BSEN_19931_8_joints
         End If
 
         y += 2 * dy
+        prFont.Dispose()
+        prFontb.Dispose()
     End Sub
 End Class
