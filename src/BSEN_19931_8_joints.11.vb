@@ -74,7 +74,7 @@ Partial Public Class BSEN_19931_8_joints
         grp.FillRectangle(myBrushDarkSlateGray, rect)
 
         'Draw label
-        myWidthTxt = -0.5 * grp.MeasureString("Chord", myFontNormal).Width
+        myWidthTxt = -0.5 * grp.MeasureString("Chord", myFontBold).Width
         ' Puts the label half a chord height below the chord's lower face.
         myHeightTxt = rect.Height
         grp.DrawString("Chord", myFontBold, Drawing.Brushes.Black, myWidthTxt, myHeightTxt)
@@ -503,6 +503,20 @@ Partial Public Class BSEN_19931_8_joints
             ' still returned.
             MsgBox("Fall through in select case in bitmap, mIs_TY etc.", MsgBoxStyle.Critical)
         End If
+
+        myPenGridLine.Dispose()
+        myPenOutline.Dispose()
+        myPenWhite.Dispose()
+        myPenHidden.Dispose()
+        myFontNormal.Dispose()
+        myFontBold.Dispose()
+        myFontBoldTitle.Dispose()
+        myBrushDarkSlateGray.Dispose()
+        myBrushDarkGray.Dispose()
+        myBrushDarkBlue.Dispose()
+        myBrushDarkRed.Dispose()
+        myBrushWhite.Dispose()
+        grp.Dispose()
 
         Return bmp
     End Function
