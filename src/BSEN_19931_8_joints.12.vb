@@ -352,6 +352,10 @@ Partial Public Class BSEN_19931_8_joints
             End Try
 
         End If
+        penJoint.Dispose() : penBlack.Dispose() : penWhite.Dispose() : penDash.Dispose()
+        fnt_reg.Dispose() : fnt_bold.Dispose() : fnt_big.Dispose()
+        brushIcon.Dispose() : brushMemb1.Dispose() : brushBrace2.Dispose() : brushBrace3.Dispose() : brushW.Dispose()
+        myGraphics.Dispose()
         Return (NetBitMap)
 
     End Function
