@@ -88,6 +88,7 @@ Partial Public Class BSEN_19931_8_joints
         fnum = FreeFile()
 
         FileOpen(fnum, fname, OpenMode.Input)
+        Try
 
         Dim line As String
         line = LineInput(fnum)   '   fname
@@ -207,8 +208,9 @@ Partial Public Class BSEN_19931_8_joints
         line = LineInput(fnum)
         txtReinforcement_2.Text = line
 
-
-        FileClose(fnum)
+        Finally
+            FileClose(fnum)
+        End Try
 
     End Sub
 
@@ -499,7 +501,7 @@ Partial Public Class BSEN_19931_8_joints
                     cMsg.Message = "Sum Of N(i)Ed * Sin(theta(i)) Is " & Format(i * mcvP, "0.00") + "  kN"
                     mcMessages.Add(cMsg)
 
-                    If i / cd > 0.2 Then
+                    If Abs(i) / cd > 0.2 Then
                         cMsg = New cMessageJoint()
                         cMsg.Message = "The out-Of-balance vertical load Is > 20% Of greatest brace vertical component"
                         mcMessages.Add(cMsg)
