@@ -123,19 +123,19 @@ Partial Public Class BSEN_19931_8_joints
         ecc = fncEccentricity(1, 2)
         ' Only braces 1 and 2 are checked. A ratio from −0.55 to 0.25 passes silently; outside
         ' that range one message and one report line are added.
-        If ecc / mB(0) > 0.25 Then
+        If ecc / mH(0) > 0.25 Then
             aMessage = New cMessageJoint
-            aMessage.Message = "Section 5.1.5 (5) Eccentricity = " & (Format(ecc, "0.00") & " > 0.25 * b0")
+            aMessage.Message = "Section 5.1.5 (5) Eccentricity = " & (Format(ecc, "0.00") & " > 0.25 * h0")
             mcMessages.Add(aMessage)
 
-            a = "Section 5.1.5 (5) Eccentricity = " & (Format(ecc, "0.00") & " > 0.25 * b0")
+            a = "Section 5.1.5 (5) Eccentricity = " & (Format(ecc, "0.00") & " > 0.25 * h0")
             Call AddCalcDetails(a)
 
-        ElseIf ecc / mB(0) < -0.55 Then
+        ElseIf ecc / mH(0) < -0.55 Then
             aMessage = New cMessageJoint
-            aMessage.Message = "Section 5.1.5 (5)   Eccentricity = " & (Format(ecc, "0.00") & " < -0.55 * b0")
+            aMessage.Message = "Section 5.1.5 (5)   Eccentricity = " & (Format(ecc, "0.00") & " < -0.55 * h0")
             mcMessages.Add(aMessage)
-            a = "Section 5.1.5 (5)   Eccentricity = " & (Format(ecc, "0.00") & " < -0.55 * b0")
+            a = "Section 5.1.5 (5)   Eccentricity = " & (Format(ecc, "0.00") & " < -0.55 * h0")
             Call AddCalcDetails(a)
         End If
 
@@ -213,12 +213,12 @@ Partial Public Class BSEN_19931_8_joints
         Call AddCalcDetails(a)
         a = " Table 9.18 fb Mip = " & fbMip.ToString("0")
         Call AddCalcDetails(a)
-        Res(3) = Kp * mFy(i) * (mSect(i).Wpl_1 - (1 - mBeff(i) / mB(i)) * mB(i) * (mH(i) - mt(i)) * mt(i))
+        Res(3) = Kp * mFy(i) * (mSect(i).Wpl_1 - (1 - mBeff(i) / mB(i)) * mB(i) * (mH(i) - mt(i)) * mt(i)) / mGammaM5
         Res_case(3) = "Brace failure"
         a = "Mip.Rd = " & Format(Res(3) * mcvM, "0.00") & "        " & Res_case(3)
         Call AddCalcDetails(a)
 
-        Res(4) = Kp * mFy(0) * mt(0) / System.Math.Sqrt(3) * (0.33 * mH(i) ^ 2 + bep * mH(i))
+        Res(4) = Kp * mFy(0) * mt(0) / System.Math.Sqrt(3) * (0.33 * mH(i) ^ 2 + bep * mH(i)) / mGammaM5
         Res_case(4) = "Chord punching shear"
         a = "Mip.Rd = " & Format(Res(4) * mcvM, "0.00") & "        " & Res_case(4)
         Call AddCalcDetails(a)
@@ -303,7 +303,7 @@ Partial Public Class BSEN_19931_8_joints
         a = "Mop.Rd = " & Format(Res(3) * mcvM, "0.00") & "        " & Res_case(3)
         Call AddCalcDetails(a)
 
-        Res(4) = Kp * mFy(0) * mt(0) / System.Math.Sqrt(3) * (mH(i) * mB(i) + 0.33 * (mB(i) ^ 2 - (mB(i) - bep) ^ 2))
+        Res(4) = Kp * mFy(0) * mt(0) / System.Math.Sqrt(3) * (mH(i) * mB(i) + 0.33 * (mB(i) ^ 2 - (mB(i) - bep) ^ 2)) / mGammaM5
         Res_case(4) = "Chord punching shear"
         a = "Mop.Rd = " & Format(Res(4) * mcvM, "0.00") & "        " & Res_case(4)
         Call AddCalcDetails(a)
@@ -424,7 +424,7 @@ Partial Public Class BSEN_19931_8_joints
                 Av = 2 * mH(0) * mt(0)
                 ' Set only when cos θ1 > h1/h0. The test is repeated below, so Res(5) is only read
                 ' when it was filled.
-                Res(5) = mFy(0) * Av / (System.Math.Sqrt(3) * System.Math.Sin(mTheta(1)))
+                Res(5) = mFy(0) * Av / (System.Math.Sqrt(3) * System.Math.Sin(mTheta(1))) / mGammaM5
                 Res_case(5) = "X Chord shear"
                 a = "N1.Rd = " & Format(Res(5) * mcvP, "0.00") & "        " & Res_case(5)
                 Call AddCalcDetails(a)
@@ -491,7 +491,7 @@ Partial Public Class BSEN_19931_8_joints
             'refer 9.2.2
             Dim fw As Double
             fw = 2 * mH(0) * mt(0)
-            Res(6) = mFy(0) * fw / (System.Math.Sqrt(3) * System.Math.Sin(mTheta(1)))
+            Res(6) = mFy(0) * fw / (System.Math.Sqrt(3) * System.Math.Sin(mTheta(1))) / mGammaM5
             Res_case(6) = "Chord shear failure check 9.7.1 (5)"
             a = " N1.Rd  = " & Format(Res(6) * mcvP, "0.00") & "    " & Res_case(6)
             Call AddCalcDetails(a)
@@ -691,7 +691,7 @@ Partial Public Class BSEN_19931_8_joints
             fnc_K_ChordShear_N0Rd = -99
             Exit Function
         End If
-        ans = (mArea(0) - mAreaV0_gap) * mFy(0) + mAreaV0_gap * mFy(0) * System.Math.Sqrt(1 - (mV0gap_Ed / mV0gap_Rd) ^ 2) / mGammaM5
+        ans = ((mArea(0) - mAreaV0_gap) * mFy(0) + mAreaV0_gap * mFy(0) * System.Math.Sqrt(1 - (mV0gap_Ed / mV0gap_Rd) ^ 2)) / mGammaM5
 
         fnc_K_ChordShear_N0Rd = ans
     End Function
@@ -738,7 +738,7 @@ Partial Public Class BSEN_19931_8_joints
 
         If mTpFlange > 0 Then
             'related to Ep local load
-            Av = Kp * mFy(0) * mt(0) + mTpFlange / (System.Math.Sqrt(3) * System.Math.Sin(mTheta(i)))
+            Av = Kp * mFy(0) * (mt(0) + mTpFlange) / (System.Math.Sqrt(3) * System.Math.Sin(mTheta(i)))
         Else
             Av = Kp * mFy(0) * mt(0) / (System.Math.Sqrt(3) * System.Math.Sin(mTheta(i)))
         End If
