@@ -32,9 +32,9 @@ Public Class cBSEN_1993_AngleCheck
     Private mIsAnnexBB As Boolean = False
 
     Private mJoint_Bolt_number As Integer
-    Private mJoint_e2 As Integer
-    Private mJoint_d0 As Integer
-    Private mJoint_pitch As Integer
+    Private mJoint_e2 As Double
+    Private mJoint_d0 As Double
+    Private mJoint_pitch As Double
     Private mJointIsBolted As Boolean
 
     Private mSectionClassification As Integer
@@ -184,22 +184,21 @@ Public Class cBSEN_1993_AngleCheck
     Public WriteOnly Property Joint_e2() As Double
         Set(value As Double)
 
-            ' Stored in an Integer field, so the value is rounded to a whole number. VB rounds
-            ' halves to even, so 12.5 becomes 12.
+            ' Stored in a Double field, so fractional millimetres are kept.
             mJoint_e2 = value
         End Set
     End Property
     Public WriteOnly Property Joint_pitch() As Double
         Set(value As Double)
 
-            ' Rounded to a whole number, as for Joint_e2.
+            ' Stored unrounded, as for Joint_e2.
             mJoint_pitch = value
         End Set
     End Property
     Public WriteOnly Property Joint_d0() As Double
         Set(value As Double)
 
-            ' Rounded to a whole number, as for Joint_e2.
+            ' Stored unrounded, as for Joint_e2.
             mJoint_d0 = value
         End Set
     End Property
@@ -476,10 +475,10 @@ Public Class cBSEN_1993_AngleCheck
         If (mLc_VV = 0) Or (mMuu_Ed = 0 And mMvv_Ed = 0) Then
             str = "LTB check. Lvv = 0  or no moments applied. No check required"
             AddCalcDetails(str)
+            mIR_6_54 = 0
         Else
             ' BS5950_B_2_LTB must run first because it sets mMcr, which c6_3_2_LTB_check divides
-            ' by. When this branch is skipped, mIR_6_54 keeps its earlier value, which is 0 on a
-            ' new instance.
+            ' by. When this branch is skipped, mIR_6_54 is set to 0.
             BS5950_B_2_LTB()
             c6_3_2_LTB_check()
         End If
@@ -882,8 +881,8 @@ Public Class cBSEN_1993_AngleCheck
         mVplRd_Y = ShearAreaY * (mFy / Math.Sqrt(3)) / (mGammaM0)
         mVplRd_z = ShearAreaZ * (mFy / Math.Sqrt(3)) / (mGammaM0)
 
-        mIR_6_17_Y = mFv_Y_Ed / (mVplRd_Y * mcvF)
-        mIR_6_17_Z = mFv_Z_Ed / (mVplRd_z * mcvF)
+        mIR_6_17_Y = Math.Abs(mFv_Y_Ed) / (mVplRd_Y * mcvF)
+        mIR_6_17_Z = Math.Abs(mFv_Z_Ed) / (mVplRd_z * mcvF)
 
         Dim str As String
         str = vbCrLf & "6.2.6 Shear"
@@ -1366,9 +1365,9 @@ Public Class cBSEN_1993_AngleCheck
 
         alpha = 0.34
 
-        ' Mcr here is pb × smallest |W.el.uu|. When Wel_uu1 is positive and is that smallest
-        ' modulus, this reduces to sqrt(fy_red / pb). Example: 275 / 200 gives λLT = 1.17.
-        LambdaLT = Math.Sqrt(mS.EC_Wel_uu1 * mFy_red / mMcr)
+        ' Mcr here is pb × smallest |W.el.uu|. Using that same modulus, this reduces to
+        ' sqrt(fy_red / pb). Example: 275 / 200 gives λLT = 1.17.
+        LambdaLT = Math.Sqrt(Math.Min(Math.Abs(mS.EC_Wel_uu1), Math.Abs(mS.EC_Wel_uu2)) * mFy_red / mMcr)
         PhiLT = 0.5 * (1 + alpha * (LambdaLT - 0.2) + LambdaLT ^ 2)
 
         str = " " & mchrLambda & "bar.LT = " & LambdaLT.ToString("0.00") & "     " & mchrPhi & " = " & _
@@ -1385,8 +1384,8 @@ Public Class cBSEN_1993_AngleCheck
         AddCalcDetails(str)
 
 
-        ' Uses the signed Wel_uu1, not the smallest modulus as in 6.2.5.
-        mMbuuRd = ChiLT_U_M * mS.EC_Wel_uu1 * mFy_red / mGammaM1
+        ' Uses the smallest absolute modulus, as in 6.2.5.
+        mMbuuRd = ChiLT_U_M * Math.Min(Math.Abs(mS.EC_Wel_uu1), Math.Abs(mS.EC_Wel_uu2)) * mFy_red / mGammaM1
 
         ' Example: Mu.Ed = 4 kNm against Mb.uu.Rd = 5 × 10⁶ Nmm gives 0.80.
         mIR_6_54 = mMuu_Ed / (mMbuuRd * mcvM)

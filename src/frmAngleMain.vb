@@ -38,13 +38,12 @@ Partial Public Class frmAngleMain
     Private mJointIsWelded As Boolean             'User selected option
     Private mJointIsBolted As Boolean             'User selected option
     ''' <summary>
-    ''' These joint dimensions are Integer, so a fractional value assigned from a Double is rounded
-    ''' to a whole number. Halves go to the even value: 2.5 becomes 2 and 3.5 becomes 4.
+    ''' The bolt number is a whole number; the joint dimensions keep fractional millimetres.
     ''' </summary>
     Private mJoint_Bolt_number As Integer         'n2
-    Private mJoint_e2 As Integer                  'e2
-    Private mJoint_d0 As Integer                  'd0
-    Private mJoint_pitch As Integer               'p1
+    Private mJoint_e2 As Double                   'e2
+    Private mJoint_d0 As Double                   'd0
+    Private mJoint_pitch As Double                'p1
     Private mIR_N_txt As String                   'useful to show users which values are candidates at each step
     Private mIR_Muu_txt As String                 'useful to show users which values are candidates at each step
     Private mIR_Mvv_txt As String                 'useful to show users which values are candidates at each step
