@@ -70,7 +70,7 @@ Friend Class cSectionAngle
             Return mCalcDetails
         End Get
         Set(ByVal value As String)
-            mUnits = value
+            mCalcDetails = value
         End Set
     End Property
 
@@ -916,6 +916,7 @@ Friend Class cSectionAngle
         m_Sxx = m_Sxx * mmtoin ^ 3
         m_Syy = m_Syy * mmtoin ^ 3
         m_Jtorsion = m_Jtorsion * mmtoin ^ 4
+        m_EC_TorsionalConstant = m_EC_TorsionalConstant * mmtoin ^ 4
         m_Iwarping = m_Iwarping * mmtoin ^ 6
         ' The monosymmetry constant is a length, so it scales by the factor once.
         m_Bw = m_Bw * mmtoin
