@@ -56,7 +56,7 @@ Partial Public Class frmAngleMain
             TabControl1.SelectedIndex = 0 'input tab
 
         Catch ex As Exception
-            ex.InnerException.ToString()
+            MsgBox(ex.ToString)
         End Try
 
         IsInitializing = False
@@ -285,7 +285,7 @@ Partial Public Class frmAngleMain
         End If
 
         'joint check is Tension and bolted
-        If mJointIsBolted And mN_Ed < 0 Then
+        If optLegFixingBolted.Checked And mN_Ed < 0 Then
             ' Bolt data is required only for a bolted joint in tension, the same case the
             ' calculation sheet prints.
             If mJoint_Bolt_number <= 0 Or mJoint_d0 <= 0 Or mJoint_e2 <= 0 Or mJoint_pitch <= 0 Then
@@ -311,7 +311,7 @@ Partial Public Class frmAngleMain
         mAcheck = New cBSEN_1993_AngleCheck
 
         ' mJointIsBolted is refreshed from the option button here. DataCheckOK runs earlier in
-        ' RecalculateAll, so it sees the value left by the previous check or by the form load.
+        ' RecalculateAll, so it reads the option button directly.
         If optLegFixingBolted.Checked = True Then
             mJointIsBolted = True
         Else
@@ -573,7 +573,7 @@ Partial Public Class frmAngleMain
         tempY = X - 0.15 * tempY
         X = X + tempF
         e.Graphics.DrawString("Mu.Ed = " & Format(mAcheck.Muu_Ed, "##,##0.00"), InputVariableFont, Brushes.Black, CInt(c1), X)
-        e.Graphics.DrawString("Mz.Ed = " & Format(mAcheck.Mvv_Ed, "##,##0.00"), InputVariableFont, Brushes.Black, c3, X)
+        e.Graphics.DrawString("Mv.Ed = " & Format(mAcheck.Mvv_Ed, "##,##0.00"), InputVariableFont, Brushes.Black, c3, X)
 
         X = X + 2 * tempF
         e.Graphics.DrawString("Member input", InputVariableFontB, Brushes.Black, CInt(c1), X)
@@ -676,6 +676,10 @@ Partial Public Class frmAngleMain
         e.Graphics.DrawString(General1.Footer2, InputVariableFont, Brushes.Black, CInt(c1), X) : X = X + tempF
         e.Graphics.DrawString(General1.Footer3, InputVariableFont, Brushes.Black, CInt(c1), X)
 
+        InputVariableFont.Dispose()
+        InputVariableFontB.Dispose()
+        TitleFont.Dispose()
+
     End Sub
 
     Private Sub PrintCodeCheck(ByRef y As Single, ByVal e As System.Drawing.Printing.PrintPageEventArgs)
@@ -708,6 +712,9 @@ Partial Public Class frmAngleMain
         e.Graphics.DrawString("6.2.1 (7)  N.Ed/N.Rd + Mu.Ed/Mu.Rd + Mv.Ed/Mv.Rd = " & mIR_N_txt & " + " & mIR_Muu_txt & " + " & _
                               mIR_Mvv_txt & " = " & mIRsum.ToString("0.00") & IIf(mIRsum <= 1, "  OK", "  FAILS"), InputVariableFont, Brushes.Black, c1, y)
         y = y + tempF
+
+        InputVariableFont.Dispose()
+        InputVariableFontB.Dispose()
 
     End Sub
 
