@@ -273,6 +273,7 @@ Partial Friend Class frmMain
             End If
         End If
 
+        Try
         'Section
         With s
             .UserDescription = LineInput(iFnum).Trim()
@@ -321,7 +322,9 @@ Partial Friend Class frmMain
         mLoadUnits = LineInput(iFnum).Trim()
         mSteelThicknesscode = LineInput(iFnum).Trim()
 
-        FileClose(iFnum) 'Close file
+        Finally
+            FileClose(iFnum) 'Close file
+        End Try
 
         m_MruList.Add(fname)
 
@@ -434,7 +437,7 @@ Partial Friend Class frmMain
         With frmUserSection
             .CallingObject = Me
             .fraUnits.Enabled = False 'already loaded earlier
-            .Show()
+            .ShowDialog()
         End With
 
         If mUserSectionCancelled Then Exit Sub
