@@ -182,7 +182,7 @@ Partial Public Class frmTorsion
         mcolIRTopTen = New Collection
 
         ' Takes the first ten rows of IRData, which the descending sort has put in order of ratio.
-        For i = 1 To 10
+        For i = 1 To Math.Min(10, Npoints)
             CP = New cTorsionCodeCheckPointEC3
             ' The key in column 2 is stored as a Double, so it is converted to a string to find
             ' the same key added above.
@@ -190,11 +190,11 @@ Partial Public Class frmTorsion
             mcolIRTopTen.Add(CP)
         Next i
 
-        ' These factors are fixed, whatever mLoadUnits is: moment 1/1000000 (Nmm to kNm) and force
-        ' 1/1000 (N to kN).
-        Dim udl_Span As Double = 1.0
-        Dim udl_stress As Double = 0.001
-        Dim udl_Moment As Double = 0.000001
+        ' These factors follow mLoadUnits: UK moment 1/1000000 (Nmm to kNm) and force 1/1000 (N to kN);
+        ' US length and moment 1/12 (in to ft, kip.in to kip.ft) and force 1.
+        Dim udl_Span As Double = If(mLoadUnits = "UK", 1.0, 1 / 12)
+        Dim udl_stress As Double = If(mLoadUnits = "UK", 0.001, 1.0)
+        Dim udl_Moment As Double = If(mLoadUnits = "UK", 0.000001, 1 / 12)
 
 
         LoaddgvTopTen(udl_Span, udl_Moment, udl_stress)
