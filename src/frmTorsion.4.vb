@@ -393,6 +393,9 @@ Partial Public Class frmTorsion
         y += lineheight
         e.Graphics.DrawString(General1.Footer3, PrintFont, Brushes.Black, x0, y)
 
+        PrintFont.Dispose()
+        PrintFontB.Dispose()
+
     End Sub
 
     Private Sub PrintDesignLoads(ByVal e As System.Drawing.Printing.PrintPageEventArgs, ByRef y As Single)
@@ -462,6 +465,9 @@ Partial Public Class frmTorsion
             e.Graphics.DrawImage(picLoadcase.Image, 625, 200)
         Catch
         End Try
+
+        PrintFont.Dispose()
+        PrintFontB.Dispose()
 
     End Sub
 

@@ -274,6 +274,9 @@ Partial Public Class frmTorsion
             End Try
         End If
 
+        bmpFont.Dispose()
+        bmsFontBold.Dispose()
+
     End Sub
 
 #End Region
