@@ -41,6 +41,7 @@ Partial Public Class frmTorsion
 
         i = FreeFile()
         FileOpen(i, fname, OpenMode.Input)
+        Try
         linetext_0 = LineInput(i)  ' version info  0.1 
         ' One header line can set both flags, so the checks below apply independently.
         If InStr(linetext_0, "***") > 0 Then ISVERSION_0 = True
@@ -103,7 +104,9 @@ Partial Public Class frmTorsion
 
         End While
 
-        FileClose(i)
+        Finally
+            FileClose(i)
+        End Try
 
 
         If mLoadCase > 0 Then

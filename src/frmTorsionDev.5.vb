@@ -16,6 +16,7 @@ Partial Public Class frmTorsionDev
         '*** Read the file ,,
 
         FileOpen(Count1, fname, OpenMode.Input)
+        Try
 
         ' The header line decides the layout of the rest of the file. "v1" files store a steel
         ' grade index and a Cmz line, and other files store Fy text instead. A "***" header means
@@ -83,7 +84,9 @@ Partial Public Class frmTorsionDev
             Cels3 = LineInput(Count1)
             dgvFlexPoints.Rows.Add(Cels1, Cels2, Cels3)
         Loop
-        FileClose(Count1)
+        Finally
+            FileClose(Count1)
+        End Try
 
         '*****
 
