@@ -76,8 +76,8 @@ Partial Public Class frmTorsionDev
         'Let's put the top ten on the collection.
         mcolIRTopTen = New Collection
         Dim count2 As Integer = 1
-        ' This loop always takes rows 1 to 10, so it needs at least ten check points in
-        ' mAnalysisArray.
+        ' This loop takes rows 1 to 10, or every row when mAnalysisArray holds fewer check
+        ' points.
         Do
             locCheckPoint = New cTorsionCodeCheckPointEC3
             ' Column 2 holds the key as a Double, and CStr turns it back into the text key used
@@ -85,15 +85,15 @@ Partial Public Class frmTorsionDev
             locCheckPoint = mcolCheckPoints.Item(CStr(dubTempArray(count2, 2)))
             mcolIRTopTen.Add(locCheckPoint)
             count2 += 1
-        Loop Until count2 > 10
+        Loop Until count2 > Math.Min(10, lngNumberOfElements)
         Dim dubM As Double
         Dim dubV As Double
         Dim dubL As Double
-        ' The top ten are always shown with the UK factors: lengths unchanged, N·mm to kNm, N to
-        ' kN. For example, 250000000 N·mm shows as 250.00.
-        dubL = 1
-        dubM = 0.000001
-        dubV = 0.001
+        ' The top ten follow mLoadUnits as in CalculateResults: UK lengths unchanged, N·mm to kNm,
+        ' N to kN (250000000 N·mm shows as 250.00); US inches to feet, kip.in to kip.ft, kip.
+        dubL = If(mLoadUnits = "UK", 1, 1 / 12)
+        dubM = If(mLoadUnits = "UK", 0.000001, 1 / 12)
+        dubV = If(mLoadUnits = "UK", 0.001, 1)
         LoaddgvTopTen(dubL, dubM, dubV)
         Me.Cursor = Cursors.Default
 
