@@ -36,6 +36,9 @@ Public Class AngleWindowTests
         Assert.Equal((60 / nbRd).ToString("0.00"), f.lbl62_N.Text)
         Assert.Equal((mv / mvRd).ToString("0.00"), f.lbl62_Mvv.Text)
         Assert.Equal((10 / (s.Breadth * s.thickness * 275 / Math.Sqrt(3) / 1000)).ToString("0.00"), f.lblResults_FvY.Text)
+        ' A shear in the other direction is as large
+        f.txtFvv_Y.Text = "-10"
+        Assert.Equal((10 / (s.Breadth * s.thickness * 275 / Math.Sqrt(3) / 1000)).ToString("0.00"), f.lblResults_FvY.Text)
         Dim sum As Double = Val(f.lbl62_N.Text) + Val(f.lbl62_Muu.Text) + Val(f.lbl62_Mvv.Text)
         Assert.Equal(If(sum <= 1, Color.LightGreen, Color.Red), f.lblPassFail_62.BackColor)
         f.cmdViewCalcs.PerformClick()
@@ -75,6 +78,11 @@ Public Class AngleWindowTests
         ' EN 1993-1-8 3.10.3: beta2 = 0.55 at p1 = 3.75 d0, fu = 410 beside the user's Fy
         Dim nuRd As Double = 0.55 * (s.Area - s.thickness * 20) * 410 / 1.25 / 1000
         Assert.Equal((100 / Math.Min(nuRd, s.Area * 275 / 1000)).ToString("0.00"), f.lbl62_N.Text)
+        ' d0 = 22.5: p1 = 3.33 d0 gives beta2 = 0.5
+        f.txtJointD0.Text = "22.5"
+        f.cmdViewCalcs.PerformClick()
+        Assert.Contains(" 2 = 0.50   Nu.Rd = " & (0.5 * (s.Area - s.thickness * 22.5) * 410 / 1.25 / 1000).ToString("0.00"), Application.OpenForms.OfType(Of frmCodeData).Last.txtData.Text)
+        f.txtJointD0.Text = "20"
         f.cmdJointHelp.PerformClick()
         Assert.Contains("3.10.3", Application.OpenForms.OfType(Of frmCodeData).Last.txtData.Text)
 

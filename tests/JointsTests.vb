@@ -52,6 +52,12 @@ Public Class JointsTests
             ' Chord in compression: n0 = -0.58, C1 = max((0.5 - 0.5 beta) beta, 0.1) = 0.12, Qf = 0.901 on 847.78
             f.txtIn_06.Text = "1500" : f.txtIn_gap.Text = "50"
             Assert.Equal("N1.Rd    = 763.47   (Chord plastification)", f.lblOut_5.Text)
+            ' Flange plate 5 mm: punching fy0 (t0 + tp) / (sqrt 3 sin 45) (2 h1 / sin 45 + b1 + be.p) = 4347.84 N/mm x 519.41 mm
+            f.txtReinforcement_0.Text = "5"
+            f.cmdViewCalcDetails.PerformClick()
+            Using d = Application.OpenForms.OfType(Of frmCodeData).Last
+                Assert.Contains("N1.Rd = 2258.32        Chord punching shear", d.txtData.Text)
+            End Using
         End Using
     End Sub
 
@@ -80,6 +86,9 @@ Public Class JointsTests
             ' 70 % > lov.lim 60 %: (Ni + Nj) cos 45 / Ns.Rd, Ns.Rd = pi/4 (Nu,i lb,i + Nu,j lb,j) = 761.85 kN
             f.txtIn_olap.Text = "70"
             Assert.Equal("0.19", f.lblRes_43.Text)
+            ' A brace at 30 degrees is within the limit
+            f.txtIn_15.Text = "30"
+            Assert.DoesNotContain("< 30 degrees", f.txtMessages.Text)
         End Using
         t.Stop()
         Assert.Equal("", said.ToString)
