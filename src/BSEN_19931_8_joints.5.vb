@@ -230,7 +230,7 @@ Partial Public Class BSEN_19931_8_joints
         If mIsInitialising = True Then Return
 
         Dim braceNo As Short
-        Dim validChords As Boolean
+        Dim inputError As Boolean
         Dim validBraces As Boolean = True
         Dim cmessage As cMessageJoint
         Dim msg As String = ""
@@ -248,9 +248,9 @@ Partial Public Class BSEN_19931_8_joints
         ' disabled.
         mIsPrintAllowed = False
 
-        CheckInputData(validChords)
+        CheckInputData(inputError)
 
-        If validChords Then Return
+        If inputError Then Return
 
         mCalcDetails = ""
 
