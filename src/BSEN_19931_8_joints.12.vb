@@ -44,7 +44,7 @@ Partial Public Class BSEN_19931_8_joints
         Dim ineg, ipos, nFW, mFW As Long
         Dim memberRectangle As Rectangle
         Dim p(3) As Point
-        Dim pweank(3) As Point
+        Dim bracePoints(3) As Point
         Dim plines(1) As Point
 
         wid_pic = picPlot.Width
@@ -279,22 +279,22 @@ Partial Public Class BSEN_19931_8_joints
             brace_width = thick_pic_unitchord * mH(inumber)
             'need to calculate the locating dimensions for the
             gap_width = brace_width / Math.Sin(mTheta(inumber))
-            ' Brace 1 is drawn toe first: pweank(0) is its toe at the origin and pweank(1) its
+            ' Brace 1 is drawn toe first: bracePoints(0) is its toe at the origin and bracePoints(1) its
             ' heel, one footprint to the left.
-            pweank(0).X = 0
-            pweank(0).Y = -chord_depth_pic / 2
-            pweank(1).X = pweank(0).X - gap_width
-            pweank(1).Y = pweank(0).Y
+            bracePoints(0).X = 0
+            bracePoints(0).Y = -chord_depth_pic / 2
+            bracePoints(1).X = bracePoints(0).X - gap_width
+            bracePoints(1).Y = bracePoints(0).Y
             'draw the parallel bracery strut
-            pweank(2).X = pweank(1).X - (member_thick * Math.Cos(mTheta(inumber)))
-            pweank(2).Y = pweank(1).Y - (member_thick * Math.Sin(mTheta(inumber)))
-            pweank(3).X = pweank(2).X + (brace_width * Math.Cos((Math.PI / 2) - mTheta(inumber)))
-            pweank(3).Y = pweank(2).Y - (brace_width * Math.Sin((Math.PI / 2) - mTheta(inumber)))
+            bracePoints(2).X = bracePoints(1).X - (member_thick * Math.Cos(mTheta(inumber)))
+            bracePoints(2).Y = bracePoints(1).Y - (member_thick * Math.Sin(mTheta(inumber)))
+            bracePoints(3).X = bracePoints(2).X + (brace_width * Math.Cos((Math.PI / 2) - mTheta(inumber)))
+            bracePoints(3).Y = bracePoints(2).Y - (brace_width * Math.Sin((Math.PI / 2) - mTheta(inumber)))
             Try
-                myGraphics.FillPolygon(brushMemb1, pweank)
+                myGraphics.FillPolygon(brushMemb1, bracePoints)
                 'write in brace number
-                mFW = (pweank(0).X + pweank(2).X) / 2
-                nFW = (pweank(1).Y + pweank(3).Y) / 2
+                mFW = (bracePoints(0).X + bracePoints(2).X) / 2
+                nFW = (bracePoints(1).Y + bracePoints(3).Y) / 2
                 'need to write text on light background in overlap conditions.
                 If mIs_Kolap Then
                     myGraphics.DrawString(CStr(inumber), fnt_bold, Brushes.White, mFW, nFW)
@@ -318,20 +318,20 @@ Partial Public Class BSEN_19931_8_joints
             brace_width = thick_pic_unitchord * mH(inumber)
             'need to calculate the locating dimensions for the
             gap_width = brace_width / Math.Sin(mTheta(inumber))
-            pweank(0).X = 0
-            pweank(0).Y = -chord_depth_pic / 2
-            pweank(1).X = pweank(0).X - gap_width
-            pweank(1).Y = pweank(0).Y
+            bracePoints(0).X = 0
+            bracePoints(0).Y = -chord_depth_pic / 2
+            bracePoints(1).X = bracePoints(0).X - gap_width
+            bracePoints(1).Y = bracePoints(0).Y
             'draw the parallel bracery strut
-            pweank(2).X = pweank(1).X - (member_thick * Math.Cos(mTheta(inumber)))
-            pweank(2).Y = pweank(1).Y - (member_thick * Math.Sin(mTheta(inumber)))
-            pweank(3).X = pweank(2).X + (brace_width * Math.Cos((Math.PI / 2) - mTheta(inumber)))
-            pweank(3).Y = pweank(2).Y - (brace_width * Math.Sin((Math.PI / 2) - mTheta(inumber)))
+            bracePoints(2).X = bracePoints(1).X - (member_thick * Math.Cos(mTheta(inumber)))
+            bracePoints(2).Y = bracePoints(1).Y - (member_thick * Math.Sin(mTheta(inumber)))
+            bracePoints(3).X = bracePoints(2).X + (brace_width * Math.Cos((Math.PI / 2) - mTheta(inumber)))
+            bracePoints(3).Y = bracePoints(2).Y - (brace_width * Math.Sin((Math.PI / 2) - mTheta(inumber)))
             Try
-                myGraphics.FillPolygon(brushMemb1, pweank)
+                myGraphics.FillPolygon(brushMemb1, bracePoints)
                 'write in brace number
-                mFW = (pweank(0).X + pweank(2).X) / 2
-                nFW = (pweank(1).Y + pweank(3).Y) / 2
+                mFW = (bracePoints(0).X + bracePoints(2).X) / 2
+                nFW = (bracePoints(1).Y + bracePoints(3).Y) / 2
                 'need to write text on light background in overlap conditions.
                 If mIs_Kolap Then
                     myGraphics.DrawString(CStr(inumber), fnt_bold, Brushes.White, mFW, nFW)
