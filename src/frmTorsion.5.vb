@@ -45,7 +45,7 @@ Partial Public Class frmTorsion
 
 
         Dim bmpFont As New Font("Courier New", 10, FontStyle.Regular)
-        Dim bmsFontBold As New Font("Courier New", 10, FontStyle.Bold)
+        Dim bmpFontBold As New Font("Courier New", 10, FontStyle.Bold)
         ' Line pitch for every row; all vertical spacing below is a multiple of this height.
         Dim plotHeight As Single = bmpFont.GetHeight(e.Graphics)
 
@@ -91,7 +91,7 @@ Partial Public Class frmTorsion
 
 
         y = y + 2 * plotHeight
-        e.Graphics.DrawString("Section", bmsFontBold, Brushes.Black, xmargin, y)
+        e.Graphics.DrawString("Section", bmpFontBold, Brushes.Black, xmargin, y)
         Dim strout As String = mS.UserDescription & "  "
         e.Graphics.DrawString(strout, bmpFont, Brushes.Black, xd, y)
         ' A user-entered Fy prints alone in the grade's place; a listed grade prints both the
@@ -180,7 +180,7 @@ Partial Public Class frmTorsion
         End If
 
         y = y + plotHeight
-        e.Graphics.DrawString("Effective lengths ", bmsFontBold, Brushes.Black, xmargin, y)
+        e.Graphics.DrawString("Effective lengths ", bmpFontBold, Brushes.Black, xmargin, y)
 
         y = y + plotHeight
         ' convtoKN serves as the length factor here and for X in the table: 1 with "UK" units,
@@ -188,7 +188,7 @@ Partial Public Class frmTorsion
         e.Graphics.DrawString("Lcr.LTB = " + (mLb * convtoKN).ToString("0.00"), bmpFont, Brushes.Black, xmargin, y)
 
         y = y + 2 * plotHeight
-        e.Graphics.DrawString("Lateral torsional buckling", bmsFontBold, Brushes.Black, xmargin, y)
+        e.Graphics.DrawString("Lateral torsional buckling", bmpFontBold, Brushes.Black, xmargin, y)
         y = y + plotHeight
         e.Graphics.DrawString("C1 = " + mC1LTB.ToString("0.00") + "   C2 = " + CStr(mC2LTB), _
         bmpFont, Brushes.Black, xmargin, y)
@@ -275,7 +275,7 @@ Partial Public Class frmTorsion
         End If
 
         bmpFont.Dispose()
-        bmsFontBold.Dispose()
+        bmpFontBold.Dispose()
 
     End Sub
 
