@@ -717,10 +717,6 @@ Partial Public Class BSEN_19931_8_joints
         ' Kg holds the effective width from fnc_Beff.
         Kg = fnc_Beff(i) 'kg
         'New version for tubes 4.4
-        Dim X As Double
-        Dim Y As Double
-        X = Kp * mFy(i) * mt(i)
-        Y = 2 * mH(i) - 4 * mt(i) + mB(i) + Kg
         ans = Kp * mFy(i) * mt(i) * (2 * mH(i) - 4 * mt(i) + mB(i) + Kg) / mGammaM5
 
         Return ans
