@@ -725,7 +725,7 @@ Partial Public Class BSEN_19931_8_joints
 
     Private Function fnc_K_ChordPunch(ByVal i As Short) As Double
         Dim ans As Double
-        Dim Beta_p As Object
+        Dim Beta_p As Double
         Dim Av As Double
         Dim Kp As Double
         Beta_p = fnc_Bep(i)
