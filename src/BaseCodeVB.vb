@@ -3,7 +3,7 @@ Option Explicit On
 Namespace Global.BaseCodeVB
 
     ''' <summary>
-    ''' The angle window's catalogue calls (frmAngleMain.3.vb imports BaseCodeVB): the angles ("L")
+    ''' The angle window's catalogue calls (frmAngleMain.CodeCheck.vb imports BaseCodeVB): the angles ("L")
     ''' of the section catalogue, each returned as a cSectionAngle. The window keeps the catalogue
     ''' it has read, whatever file the torsion windows read.
     ''' </summary>
