@@ -279,8 +279,8 @@ Partial Public Class BSEN_19931_8_joints
             brace_width = thick_pic_unitchord * mH(inumber)
             'need to calculate the locating dimensions for the
             gap_width = brace_width / Math.Sin(mTheta(inumber))
-            ' Brace 1 is drawn toe first: bracePoints(0) is its toe at the origin and bracePoints(1) its
-            ' heel, one footprint to the left.
+            ' Brace 1 is drawn toe first: bracePoints(0) is its toe at the origin and
+            ' bracePoints(1) its heel, one footprint to the left.
             bracePoints(0).X = 0
             bracePoints(0).Y = -chord_depth_pic / 2
             bracePoints(1).X = bracePoints(0).X - gap_width
