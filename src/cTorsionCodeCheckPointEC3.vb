@@ -380,7 +380,7 @@ Public Class cTorsionCodeCheckPointEC3
             mClassF = 4
         End If
         ' (c/t)overall ratio Overall section ratio
-        If mClassF <= 2 Then
+        If mClassF <= 2 And mClassW <= 2 Then
             mWy = mS.Wply
         Else
             mWy = mS.Wely
@@ -784,7 +784,7 @@ Public Class cTorsionCodeCheckPointEC3
                         'EN 1993-1-1 5.3 (5) Eq (5.8)
                     End If
                 Else 'No intermediate web stiffeners
-                    If lambda_bar_w < 0.83 Then
+                    If lambda_bar_w < 0.83 / mNeta Then
                         chi_w = mNeta
                     Else
                         chi_w = 0.83 / lambda_bar_w

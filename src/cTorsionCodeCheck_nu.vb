@@ -47,9 +47,9 @@ Public Class cTorsionCodeCheck_nu
         tf = Me.mS.Tflange
         dsest = Me.mS.Depth - 2 * tf - 2 * Me.mS.radius
         '--------CLASSIFICATION-------------
-        If dsest / tf <= 72 * epsilon Then
+        If dsest / Me.mS.tweb <= 72 * epsilon Then
             Me.mClassW = 1
-        ElseIf dsest / tf <= 83 * epsilon Then
+        ElseIf dsest / Me.mS.tweb <= 83 * epsilon Then
             Me.mClassW = 2
         Else
             Me.mClassW = 3

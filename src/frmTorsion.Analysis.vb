@@ -558,9 +558,8 @@ Partial Public Class frmTorsion
                 CP.Myed = Val(DGV_GetCellContents(dgvFlexPoints, npts, 1)) * udl_Moment
                 CP.Vyed = Val(DGV_GetCellContents(dgvFlexPoints, npts, 2)) * udl_Stress  'laterial shear load at x
                 CP.key = npts + 1
-                ' The key is the x distance as text, so two rows with the same x make
-                ' Collection.Add throw.
-                mcolCheckPoints.Add(CP, CStr(CP.Xdistance))
+                ' The key is the row number as text, so two rows with the same x are both checked.
+                mcolCheckPoints.Add(CP, CStr(CP.key))
             End If
             npts = npts + 1
 

@@ -362,11 +362,10 @@ Partial Public Class frmTorsionDev
                 locCheckPoint.Myed = Val(General1.DGV_GetCellContents(dgvFlexPoints, bytRow, 1)) * dubMultiplierM
                 locCheckPoint.Vyed = Val(General1.DGV_GetCellContents(dgvFlexPoints, bytRow, 2)) * dubMultiplierV
                 ' The key counts every grid row, so it matches the row's position in the grid and
-                ' not its x order.
+                ' not its x order. Check points are keyed by it, as the analysis points are, so two
+                ' grid rows with the same x are both checked.
                 locCheckPoint.key = bytRow + 1
-                ' Check points are keyed by their x distance, so two grid rows with the same x
-                ' make Collection.Add throw an ArgumentException.
-                mcolCheckPoints.Add(locCheckPoint, CStr(locCheckPoint.Xdistance))
+                mcolCheckPoints.Add(locCheckPoint, CStr(locCheckPoint.key))
             End If
             bytRow += 1
         Next

@@ -157,7 +157,7 @@ Partial Public Class frmTorsionDev
     Private Sub DisplayWarning(ByRef lbl As Object, ByRef txt As String)
         'used to display warnings in program,,
         If UCase(txt) = "CLEAR" Then
-            CallByName(lbl, "BackColor", CallType.Let, ColorTranslator.ToOle(SystemColors.Control))
+            CallByName(lbl, "BackColor", CallType.Let, SystemColors.Control)
             CallByName(lbl, "BorderStyle", CallType.Let, 0)
             CallByName(lbl, "text", CallType.Let, "")
         Else

@@ -43,6 +43,24 @@ Public Class TorsionTests
         Assert.Equal(135.05, cp.MbRd / 1000000.0#, 1)
     End Sub
 
+    ' A welded 520 x 250 I, flanges 20 mm (c/tf = 6.1), fy 275 (epsilon 0.924). A 5 mm web (hw/tw = 96 > 83 epsilon)
+    ' is class 3: My.Rd = Wel.y fy = 671.41E6 / 260 x 275 = 710.15 kNm. An 8 mm web (hw/tw = 60 > 72 epsilon / eta)
+    ' buckles in shear: lambda.w = 0.76 (275 / (5.34 x 190000 (8/480)^2))^0.5 = 0.751 < 0.83, but above 0.83 / eta,
+    ' so chi.w = 0.83 / 0.751 = 1.106 and Vb.Rd = 1.106 x 275 x 1.2 x 480 x 8 / 3^0.5 = 808.87 kN.
+    <Fact>
+    Public Sub SlenderWebsTakeTheElasticModulusAndShearBuckling()
+        Dim s As New cSectionProperties
+        s.Fabricated = True
+        s.SetDimensionsByShape("I", 520, 250, 20, 250, 20, 5)
+        Dim cp As New cTorsionCodeCheckPointEC3 With {.Section = s, .Fy = 275, .Lb_LTB = 1000, .C1_LTB = 1, .Cmz = 0.9}
+        cp.CalculateCodeCheck()
+        Assert.Equal(710.15, cp.MyRd / 1000000.0#, 2)
+        s.SetDimensionsByShape("I", 520, 250, 20, 250, 20, 8)
+        cp = New cTorsionCodeCheckPointEC3 With {.Section = s, .Fy = 275, .Lb_LTB = 1000, .C1_LTB = 1, .Cmz = 0.9, .Vyed = 400000}
+        cp.CalculateCodeCheck()
+        Assert.Equal(400 / 808.87, cp.IR_WebShear, 4)
+    End Sub
+
     Private Function TorsionWindow(ByVal loadCase As Integer) As frmTorsionDev
         Dim f = BS_EN_1993_2005.My.MyProject.Forms.frmTorsionDev
         f.Show()
@@ -77,6 +95,10 @@ Public Class TorsionTests
         ' Case 3: phi'(0) = T/2/G.It (1 - 1/cosh(3000/a)), tau.t = G.tw.phi' = 58.9 MPa at both ends,
         ' V.Rd = 693.1 (1 - 58.9/198.5)^0.5 = 581.3 kN, so 100 kN either way gives 0.17.
         Assert.Equal({"0.17", "0.17"}, Check(f, 3, "100", "-100"))
+        ' A second point at the same x is checked as well.
+        f.dgvFlexPoints.Rows.Add("6000", "0", "-100")
+        f.btnRunCheck.PerformClick()
+        Assert.Equal("0.17", f.dgvResults.Rows(2).Cells(5).Value)
         f.Close()
     End Sub
 
