@@ -223,6 +223,8 @@ Partial Friend Class frmMain
 
                 mLoadUnits = sr.ReadLine().Trim()
                 mSteelThicknesscode = sr.ReadLine().Trim()
+                ' Older files end here: Val gives 0 for the missing mVyEd line.
+                txtShearVy.Text = CStr(Val(sr.ReadLine()))
 
                 s.rxx = Math.Sqrt(s.Ixx / s.Area)
                 s.ryy = Math.Sqrt(s.Iyy / s.Area)

@@ -408,8 +408,8 @@ Partial Friend Class frmMain
             ' The line order below is the file layout, and a loader must read the same lines in
             ' the same order. The two branches differ: catalogue files store the section ID,
             ' factors, lengths, loads, both shears and then Fy. User section files store the full
-            ' section dimensions, then Fy before the factors, leave out mVyEd, and end with the
-            ' load units and steel thickness code.
+            ' section dimensions, then Fy before the factors, and end with the load units, steel
+            ' thickness code and mVyEd.
             If mIsUserSection = False Then
 
                 '4 - Write out the following to the save file for Catalogue sections ***
@@ -470,6 +470,7 @@ Partial Friend Class frmMain
                 '   mVsd             - the applied major axis direction shear
                 '   mLoadUnits       - the load units
                 '   mSteelThicknesscode - the steel thickness code
+                '   mVyEd            - the applied minor axis direction shear
                 With mS
                     'Write out the user-input section data from the cUserSectionProperty class
                     writer.WriteLine(.UserDescription)
@@ -512,6 +513,7 @@ Partial Friend Class frmMain
                 writer.WriteLine(mVsd)
                 writer.WriteLine(mLoadUnits)
                 writer.WriteLine(mSteelThicknesscode)
+                writer.WriteLine(mVyEd)
             End If
 
         End Using

@@ -93,15 +93,18 @@ Public Class MainWindowTests
         f.SectionObject = UserI(300)
         f.lstSteelGrade.SelectedIndex = 1
         f.txtInput_3.Text = "4000"
+        f.txtShearVy.Text = "12.5"
         Save(f, path)
         f.lstSections.SelectedIndex = 1
         f.lstSteelGrade.SelectedIndex = 0
         f.txtInput_3.Text = ""
+        f.txtShearVy.Text = ""
         OpenRecent(f, path)
         Assert.Equal(300, f.SectionObject.Depth)
         Assert.Equal("My I 300", f.SectionObject.UserDescription)
         Assert.Equal(1, f.lstSteelGrade.SelectedIndex)
         Assert.Equal("4000", f.txtInput_3.Text)
+        Assert.Equal("12.5", f.txtShearVy.Text)
         File.Delete(path)
     End Sub
 
