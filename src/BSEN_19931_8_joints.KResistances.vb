@@ -65,7 +65,7 @@ Partial Public Class BSEN_19931_8_joints
         Next i
 
         'Chord punching failure check
-        fValue(4) = fnc_K_ChordPunch(1)
+        fValue(4) = mSectionFactor * fnc_K_ChordPunch(1)
         fText(4) = "Chord punching shear"
         listMsg = "N1.Rd = " & Format(fValue(4) * mcvP, "0.00") & "        " & fText(4) : AddCalcDetails(listMsg)
 

@@ -58,6 +58,12 @@ Public Class JointsTests
             Using d = Application.OpenForms.OfType(Of frmCodeData).Last
                 Assert.Contains("N1.Rd = 2258.32        Chord punching shear", d.txtData.Text)
             End Using
+            ' CHS braces of the same size take pi/4 of it
+            f.optBraceType_1.Checked = True
+            f.cmdViewCalcDetails.PerformClick()
+            Using d = Application.OpenForms.OfType(Of frmCodeData).Last
+                Assert.Contains("N1.Rd = 1773.68        Chord punching shear", d.txtData.Text)
+            End Using
         End Using
     End Sub
 
